@@ -124,9 +124,9 @@ Partial Public Class frmIMSH019
         End If ' now localized
         Me.txtEstimatedCharge.Text = pintBatteryEstimatedChargeRemaining & "%"
 
-        ' Only the exact value "AC" counts as mains power. Any other status is shown as it stands
-        ' and is not translated in either language.
-        If pszBatteryStatus = "AC" Then
+        ' Only the status that GetPowerStatus gives for mains power (pszUsingAC) counts as AC. Any
+        ' other status is shown as it stands and is not translated in either language.
+        If pszBatteryStatus = pszUsingAC Then
             If pszDefaultLanguage = "EN" Then
                 Me.txtACStatus.Text = "Using"
                 Me.txtBatteryStatus.Text = "AC"

@@ -127,8 +127,7 @@ Public Class frmIMSH024
     End Sub
 
     Private Sub picMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picMenu.Click
-        ' Menu leaves this form shown, while Prior hides it.
-        Me.Show()
+        Me.Hide()
         frmIMSH000.Show()
     End Sub
 

@@ -109,7 +109,7 @@ Public Class frmIMSH026
 
 
         Dim lszPath As String
-        lszPath = "C:\Heron\Heron\"
+        lszPath = IO.Path.Combine(pszFilePath, My.Settings.FormsSourceFolder)
         di = New IO.DirectoryInfo(lszPath)
         If (di.Exists = True) Then          '   exists - go on
         Else

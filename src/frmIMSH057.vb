@@ -60,7 +60,7 @@ Public Class frmIMSH057
 
     End Sub
 
-    Private Sub picMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub picMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picMenu.Click
 
         Me.Hide()
         frmIMSH000.Show()
