@@ -41,7 +41,7 @@ Friend Module Ui
 
     ''' <summary>Lets the window manager's events (Activated among them) reach the forms.</summary>
     Public Sub Settle()
-        Thread.Sleep(400)
+        Thread.Sleep(150)
         Application.OpenForms(0).Invoke(New Action(Sub() Application.DoEvents()))
     End Sub
 
@@ -65,14 +65,18 @@ Friend Module Ui
     End Sub
 
     Public Sub TypeInto(ctl As Control, pszText As String)
-        Run(Sub() ctl.Text = pszText)
+        Application.OpenForms(0).Invoke(New Action(Sub() ctl.Text = pszText))
     End Sub
 
-    ''' <summary>Picks the first item of a list (a ListBox, or a ListView row by any column) that contains the text.</summary>
+    ''' <summary>Picks the first item of a ListBox that contains the text, or the first ListView row with a column that is the text.</summary>
     Public Sub Pick(lst As Control, pszText As String)
         Run(Sub()
                 If TypeOf lst Is ListView Then
-                    DirectCast(lst, ListView).Items.Cast(Of ListViewItem).First(Function(row) row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(cell) cell.Text.Contains(pszText))).Selected = True
+                    Dim rowPicked = DirectCast(lst, ListView).Items.Cast(Of ListViewItem).First(Function(row) row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(cell) cell.Text.Trim() = pszText))
+                    For Each rowOther As ListViewItem In DirectCast(lst, ListView).SelectedItems
+                        If rowOther IsNot rowPicked Then rowOther.Selected = False
+                    Next
+                    rowPicked.Selected = True
                 Else
                     Dim lstBox = DirectCast(lst, ListBox)
                     lstBox.SelectedIndex = lstBox.Items.Cast(Of Object).ToList().FindIndex(Function(item) item.ToString().Contains(pszText))
@@ -126,7 +130,8 @@ Public MustInherit Class ScreenTests
                 Next
                 Using rdrTest = cmdTest.ExecuteReader()
                     While rdrTest.Read()
-                        lstRows.Add(Convert.ToString(rdrTest.GetValue(0)))
+                        Dim objValue = rdrTest.GetValue(0)
+                        lstRows.Add(If(TypeOf objValue Is DateTime, CDate(objValue).ToString("yyyy-MM-dd HH:mm:ss"), Convert.ToString(objValue)))
                     End While
                 End Using
             End Using

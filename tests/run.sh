@@ -13,7 +13,7 @@ openbox >/dev/null 2>&1 &
 wm=$!
 sleep 1
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mono "$runner" tests/bin/Debug/net48/Heron.Tests.dll -noshadow | tee /tmp/heron-tests.log
+mono "$runner" tests/bin/Debug/net48/Heron.Tests.dll -noshadow "$@" | tee /tmp/heron-tests.log
 status=${PIPESTATUS[0]}
 kill $wm $xvfb 2>/dev/null
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/heron-tests.log |
