@@ -409,4 +409,33 @@ Public Class ShoppingTests
         Assert.Equal("15", ItemDate("int_consumed_duration", "Item " & pszTag))
         Assert.Equal(Today.ToString("yyyy-MM-dd"), ItemDate("dt_consumed", "Item " & pszTag).Substring(0, 10))
     End Sub
+
+    <Fact>
+    Public Sub GlycemicIndexListsTheDaysConsumedItems()
+        StoreItem("Grains", "Oats")
+        ResetToMenu()
+        PrepareItem("Oats")
+        ResetToMenu()
+        CookItem("Oats", "5")
+        ResetToMenu()
+        ClickOn(Run(Function() Forms.frmIMSH000.cmdConsume))
+        Dim frmConsume = Run(Function() Forms.frmIMSH016)
+        Pick(frmConsume.lstNutrients, "Oats")
+        TypeInto(frmConsume.txtConsumeDate, "06/20/2025")
+        TypeInto(frmConsume.txtConsumeTime, "07:45")
+        TypeInto(frmConsume.txtDuration, "10")
+        ClickOn(frmConsume.txtUpdate)
+        ResetToMenu()
+        ClickOn(Run(Function() Forms.frmIMSH000.cmdGlycemicIndex))
+        Dim frm = Run(Function() Forms.frmIMSH044)
+        TypeInto(frm.txtDate, "06/20/2025")
+        LeaveBox(frm.txtDate)
+        Assert.Equal({"07:45|Oats|1|55"}, Lines(frm.lstNutrients).Select(Function(line) line.TrimEnd("|"c)))
+        TypeInto(frm.txtDate, "06/21/2025")
+        LeaveBox(frm.txtDate)
+        Assert.StartsWith("H044-15", TextOf(frm.txtMessage))
+        TypeInto(frm.txtDate, "06/31/2025")
+        LeaveBox(frm.txtDate)
+        Assert.StartsWith("H044-06", TextOf(frm.txtMessage))
+    End Sub
 End Class
