@@ -162,8 +162,10 @@ Public Class frmIMSH009
             WriteDiagnostics()
         Else
             txtLanguage.Text = pszLanguageName
-            ' The next activation lists names in the new language and shows it as current.
+            ' The next activation lists names in the new language and shows it as current, and the
+            ' help is read again in that language.
             pszDefaultLanguage = pszLanguage
+            OpenHelpFile()
             picUpdate.Enabled = False
             txtUpdate.Enabled = False
             txtMessage.Text = "H009-15 Update successful"
