@@ -285,9 +285,8 @@ Public Class frmIMSH035
             txtMessage.Text = pszErrorText
             Exit Sub
         End If
-        ' txtDescription is read-only and holds the syndrome name. An add needs it to be filled
-        ' in.
-        If Len(Trim(txtDescription.Text)) = 0 Then
+        ' The gene name must be filled in.
+        If Len(Trim(txtGene.Text)) = 0 Then
             txtMessage.Text = "H035-69 Description cannot be blank"
             Exit Sub
         End If
@@ -303,11 +302,11 @@ Public Class frmIMSH035
         '
         ' insert the row
         '
-        pszCleanString = Trim(txtDescription.Text)
-        ' CleanTheString works on pszCleanString, and the result is written back to the
-        ' description box.
+        pszCleanString = Trim(txtGene.Text)
+        ' CleanTheString works on pszCleanString, and the result is written back to the gene
+        ' box.
         CleanTheString()
-        txtDescription.Text = pszCleanString
+        txtGene.Text = pszCleanString
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then Exit Sub
         pszSQL = "INSERT INTO tblSyndromeGenes (ch_region_desc,ch_gene_desc,int_onset,ky_syndrome_id,cc_gene_type,int_chromosome) VALUES (?,?,"
