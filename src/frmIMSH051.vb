@@ -118,6 +118,11 @@ Public Class frmIMSH051
             pszH051PainLocation = Trim(dr.Item(2).ToString)
             txtSeverity.Text = Trim(dr.Item(3).ToString)
             pszH051PainSeverity = Trim(dr.Item(3).ToString)
+            ' A report is loaded, so Update and Delete work again after an earlier delete.
+            picUpdate.Enabled = True
+            txtUpdate.Enabled = True
+            picDelete.Enabled = True
+            txtDelete.Enabled = True
             If Err.Number <> 0 Then
                 pszErrorText = "H051-06 " & Err.Number & " " & Err.Description
                 WriteDiagnostics()

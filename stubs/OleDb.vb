@@ -25,7 +25,6 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Private ReadOnly pszDataSource As String
         Friend Sqlite As SqliteConnection
-        Friend ReadOnly OpenReaders As New List(Of OleDbDataReader)
 
         Public Sub New(connectionString As String)
             Dim mSource = Regex.Match(connectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase)
@@ -47,9 +46,6 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             If Sqlite Is Nothing Then Return
-            For Each rdrOpen In OpenReaders.ToArray()
-                rdrOpen.Close()
-            Next
             Sqlite.Close()
             Sqlite.Dispose()
             Sqlite = Nothing
@@ -163,9 +159,9 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Dim rdrNew As New OleDbDataReader(Prepare(), cnCommand)
-            cnCommand.OpenReaders.Add(rdrNew)
-            Return rdrNew
+            Using cmdSqlite = Prepare()
+                Return New OleDbDataReader(cmdSqlite)
+            End Using
         End Function
 
         ''' <summary>
@@ -204,25 +200,33 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>
+    ''' The rows are read when the command runs, so no SQLite statement stays open: as in Jet, a
+    ''' reader that the program leaves open holds no lock, and each later statement commits at once.
+    ''' </summary>
     Public Class OleDbDataReader
-        Private ReadOnly cmdReader As SqliteCommand
-        Private ReadOnly cnReader As OleDbConnection
-        Private rdrSqlite As SqliteDataReader
+        Private ReadOnly lstRows As New List(Of Object())
+        Private intRow As Integer = -1
 
-        Friend Sub New(command As SqliteCommand, connection As OleDbConnection)
-            cmdReader = command
-            cnReader = connection
-            rdrSqlite = command.ExecuteReader()
+        Friend Sub New(command As SqliteCommand)
+            Using rdrSqlite = command.ExecuteReader()
+                While rdrSqlite.Read()
+                    Dim arrValues(rdrSqlite.FieldCount - 1) As Object
+                    rdrSqlite.GetValues(arrValues)
+                    lstRows.Add(arrValues)
+                End While
+            End Using
         End Sub
 
         Public ReadOnly Property HasRows As Boolean
             Get
-                Return rdrSqlite.HasRows
+                Return lstRows.Count > 0
             End Get
         End Property
 
         Public Function Read() As Boolean
-            Return rdrSqlite.Read()
+            intRow += 1
+            Return intRow < lstRows.Count
         End Function
 
         ''' <summary>
@@ -231,7 +235,7 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Default Public ReadOnly Property Item(ordinal As Integer) As Object
             Get
-                Dim objValue = rdrSqlite.GetValue(ordinal)
+                Dim objValue = lstRows(intRow)(ordinal)
                 Dim dtValue As DateTime
                 If TypeOf objValue Is String AndAlso DateTime.TryParseExact(CStr(objValue), "yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture, DateTimeStyles.None, dtValue) Then Return dtValue
                 Return objValue
@@ -239,11 +243,7 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Sub Close()
-            If rdrSqlite Is Nothing Then Return
-            rdrSqlite.Close()
-            cmdReader.Dispose()
-            rdrSqlite = Nothing
-            cnReader.OpenReaders.Remove(Me)
+            lstRows.Clear()
         End Sub
     End Class
 

@@ -92,6 +92,11 @@ Friend Module Ui
                    End Function)
     End Function
 
+    ''' <summary>A control that its form does not expose, found by its name.</summary>
+    Public Function Find(frm As Form, pszName As String) As Control
+        Return Run(Function() frm.Controls.Find(pszName, True)(0))
+    End Function
+
     Public Function TextOf(ctl As Control) As String
         Return Run(Function() ctl.Text)
     End Function
