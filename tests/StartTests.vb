@@ -4,11 +4,18 @@ Public Class StartTests
     Inherits ScreenTests
 
     <Fact>
-    Public Sub MenuEntryShowsItsScreenAndMenuLinkReturns()
-        ClickOn(Run(Function() Forms.frmIMSH000.cmdGenetics))
-        Assert.Equal({"frmIMSH033"}, VisibleScreens())
-        ClickOn(Run(Function() Forms.frmIMSH033.txtMenu))
-        Assert.Equal({"frmIMSH000"}, VisibleScreens())
+    Public Sub EachMenuEntryShowsItsScreenAndItsMenuLinkReturns()
+        For Each pairEntry In {"cmdShopping 001", "cmdNutrients 005", "cmdColors 007", "cmdDiagnostics 008", "cmdLanguage 009", "cmdUsers 010",
+                               "cmdAbout 011", "cmdContact 012", "cmdStore 013", "cmdPrepare 014", "cmdCook 015", "cmdConsume 016",
+                               "cmdCountries 018", "cmdLogReactions 028", "cmdCommonCodes 029", "cmdLocations 030", "cmdGenetics 033",
+                               "cmdGlycemicIndex 044", "cmdQuickDiary 046", "cmdMissingDates 047", "cmdSummary 048", "cmdStudentPain 049",
+                               "cmdPreferences 054", "cmdPackingLists 059"}.Select(Function(entry) entry.Split(" "c))
+            ClickOn(Find(Run(Function() Forms.frmIMSH000), pairEntry(0)))
+            Assert.Equal({"frmIMSH" & pairEntry(1)}, VisibleScreens())
+            ClickOn(Find(Application.OpenForms.Cast(Of Form).Single(Function(frm) frm.Name = "frmIMSH" & pairEntry(1)), "txtMenu"))
+            Assert.Equal({"frmIMSH000"}, VisibleScreens())
+        Next
+        Assert.Equal(Heron.modCommon.pintStudentID.ToString(), TextOf(Run(Function() Forms.frmIMSH049.txtStudentID)))
     End Sub
 
     <Fact>
