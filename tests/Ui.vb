@@ -41,7 +41,7 @@ Friend Module Ui
 
     ''' <summary>Lets the window manager's events (Activated among them) reach the forms.</summary>
     Public Sub Settle()
-        Thread.Sleep(150)
+        Thread.Sleep(250)
         Application.OpenForms(0).Invoke(New Action(Sub() Application.DoEvents()))
     End Sub
 
