@@ -64,7 +64,7 @@ Namespace Global.System.Management
                 Case "WIN32_VIDEOCONTROLLER" : AddVideoControllers(colFound)
                 Case "WIN32_DESKTOPMONITOR"
                     For Each scrMonitor In Windows.Forms.Screen.AllScreens
-                        AddInstance(colFound, "Name", scrMonitor.DeviceName, "ScreenWidth", scrMonitor.Bounds.Width, "ScreenHeight", scrMonitor.Bounds.Height)
+                        AddInstance(colFound, "Name", scrMonitor.DeviceName)
                     Next
                 Case "WIN32_POINTINGDEVICE" : AddPointingDevices(colFound)
             End Select
@@ -119,7 +119,7 @@ Namespace Global.System.Management
                 If dblSpeed = 0 Then dblSpeed = Val(Field("cpu MHz"))
                 Dim intCores = CInt(Val(Field("cpu cores")))
                 If intCores = 0 Then intCores = lstCpus.Select(Function(dicCpu) If(dicCpu.ContainsKey("core id"), dicCpu("core id"), dicCpu("processor"))).Distinct().Count()
-                AddInstance(colFound, "Manufacturer", pszVendor, "Name", pszModel,
+                AddInstance(colFound, "Manufacturer", pszVendor,
                             "ProcessorId", If(pszVendor = "ARM", Nothing, lngEdx.ToString("X8") & lngSignature.ToString("X8")),
                             "CurrentClockSpeed", CInt(dblSpeed), "Family", FamilyCode(pszModel, pszVendor),
                             "L2CacheSize", CacheKilobytes(lstCpus, "2"), "L3CacheSize", CacheKilobytes(lstCpus, "3"),
@@ -176,7 +176,7 @@ Namespace Global.System.Management
                 Dim arrAddresses = nicAdapter.GetIPProperties().UnicastAddresses.Select(Function(ipAddress) ipAddress.Address.ToString()).ToArray()
                 Dim pszType As String = If(nicAdapter.NetworkInterfaceType = NetworkInterfaceType.Ethernet, "Ethernet 802.3",
                                         If(nicAdapter.NetworkInterfaceType = NetworkInterfaceType.Wireless80211, "Wireless", nicAdapter.NetworkInterfaceType.ToString()))
-                AddInstance(colFound, "Name", nicAdapter.Name, "Description", nicAdapter.Description, "AdapterType", pszType,
+                AddInstance(colFound, "Name", nicAdapter.Name, "AdapterType", pszType,
                             "MACAddress", If(arrMac.Length = 0, Nothing, String.Join(":", arrMac.Select(Function(bytPart) bytPart.ToString("X2")))),
                             "IPAddress", If(arrAddresses.Length = 0, Nothing, arrAddresses))
             Next

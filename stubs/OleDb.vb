@@ -31,12 +31,6 @@ Namespace Global.System.Data.OleDb
             pszDataSource = mSource.Groups(1).Value.Replace("\", "/")
         End Sub
 
-        Public ReadOnly Property State As ConnectionState
-            Get
-                Return If(Sqlite Is Nothing, ConnectionState.Closed, ConnectionState.Open)
-            End Get
-        End Property
-
         Public Sub Open()
             If Sqlite IsNot Nothing Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
             If Not IO.File.Exists(pszDataSource) Then Throw New IO.FileNotFoundException("Could not find file '" & pszDataSource & "'.")
