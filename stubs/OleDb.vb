@@ -116,22 +116,21 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbParameter
-        Public Property ParameterName As String
-        Public Property OleDbType As OleDbType
         Public Property Value As Object
     End Class
 
     Public Class OleDbParameterCollection
-        ' In the order added, which is the order of the "?" placeholders.
+        ' In the order added, which is the order of the "?" placeholders; names and types are not
+        ' needed to bind them.
         Friend ReadOnly Items As New List(Of OleDbParameter)
 
         Public Function AddWithValue(parameterName As String, value As Object) As OleDbParameter
-            Items.Add(New OleDbParameter With {.ParameterName = parameterName, .Value = value})
+            Items.Add(New OleDbParameter With {.Value = value})
             Return Items(Items.Count - 1)
         End Function
 
         Public Function Add(parameterName As String, dbType As OleDbType) As OleDbParameter
-            Items.Add(New OleDbParameter With {.ParameterName = parameterName, .OleDbType = dbType})
+            Items.Add(New OleDbParameter())
             Return Items(Items.Count - 1)
         End Function
     End Class
@@ -189,7 +188,7 @@ Namespace Global.System.Data.OleDb
             Return cmdSqlite
         End Function
 
-        Friend Shared Function SortableDate(dtValue As DateTime) As String
+        Private Shared Function SortableDate(dtValue As DateTime) As String
             Return dtValue.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         End Function
     End Class
