@@ -45,7 +45,7 @@ Public Class DiagnosticsTests
     <Fact>
     Public Sub DatabaseTableShowsRowCountAndFormsThatUseIt()
         Dim frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblDatabase), Heron.frmIMSH020)
-        Assert.Equal(Rows("SELECT name FROM sqlite_master WHERE type = 'table'").Count.ToString(), TextOf(frm.txtTotalTables))
+        Assert.Equal(Rows("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'").Count.ToString(), TextOf(frm.txtTotalTables))
         Pick(frm.lstTables, "tblColors")
         Assert.Equal(Rows("SELECT COUNT(*) FROM tblColors").Single(), TextOf(frm.txtRows))
         Assert.Equal({"frmIMSH007", "frmIMSH017"}, Lines(frm.lstForms).Select(Function(line) line.Split(" "c)(0)))

@@ -174,13 +174,18 @@ Public Class GeneticsTests
         Assert.True(CInt(TextOf(frm.txtUsers)) >= 1)
     End Sub
 
-    <Fact>
-    Public Sub MutationsAreRecordedCheckedAndDeleted()
+    ''' <summary>056 for the test's first gene, linked to the user on 041.</summary>
+    Private Function OpenFirstGeneMutations() As Heron.frmIMSH056
         SyndromeWithGenes()
         Dim frmGenes = LinkFirstGene()
         Pick(frmGenes.lstUserGenes, "A" & pszTag)
         ClickOn(frmGenes.txtChanges)
-        Dim frm = Run(Function() Forms.frmIMSH056)
+        Return Run(Function() Forms.frmIMSH056)
+    End Function
+
+    <Fact>
+    Public Sub MutationsAreRecordedCheckedAndDeleted()
+        Dim frm = OpenFirstGeneMutations()
         Assert.Equal("A" & pszTag, TextOf(frm.txtGene))
         Assert.StartsWith("H056-21", TextOf(frm.txtMessage))
         Pick(frm.lstTypes, "Point mutation")
@@ -197,6 +202,24 @@ Public Class GeneticsTests
         Pick(frm.lstMutations, "c.2149G>A")
         ClickOn(frm.txtDelete)
         Assert.Equal({"Point mutation-c.2150C>T"}, Lines(frm.lstMutations))
+    End Sub
+
+    <Fact>
+    Public Sub GeneLinkedAfterAnUnlinkShowsNoneOfItsMutations()
+        Dim frm = OpenFirstGeneMutations()
+        Pick(frm.lstTypes, "Point mutation")
+        TypeInto(frm.txtMutationDesc, "c.35G>A")
+        ClickOn(frm.txtAdd)
+        ClickOn(frm.txtPrior)
+        Dim frmGenes = Run(Function() Forms.frmIMSH041)
+        Pick(frmGenes.lstUserGenes, "A" & pszTag)
+        ClickOn(frmGenes.txtDelete)
+        Pick(frmGenes.lstGenes, "B" & pszTag)
+        ClickOn(frmGenes.txtAdd)
+        Pick(frmGenes.lstUserGenes, "B" & pszTag)
+        ClickOn(frmGenes.txtChanges)
+        Assert.Equal("B" & pszTag, TextOf(frm.txtGene))
+        Assert.Empty(Lines(frm.lstMutations))
     End Sub
 
     <Fact>
