@@ -26,6 +26,7 @@ Public Class frmIMSH000
         GetVideoConfiguration()
         GetMouseButtons()
         GetPowerStatus()
+        SetProcessorIdentifier()
         GetProcessingResources()
         GetDatabaseVersion()
         GetCPUFamily()

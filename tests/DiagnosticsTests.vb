@@ -35,11 +35,32 @@ Public Class DiagnosticsTests
         Assert.NotEqual("", TextOf(frm.txtIPAddresses))
     End Sub
 
+    ''' <summary>What the program writes to its diagnostics log while a step runs.</summary>
+    Private Shared Function LoggedDuring(sStep As Action) As String
+        Dim swFile = Run(Function() Heron.modCommon.DiagnosticsText)
+        Dim msLog As New MemoryStream()
+        Run(Sub() Heron.modCommon.DiagnosticsText = New StreamWriter(msLog))
+        sStep()
+        Run(Sub()
+                Heron.modCommon.DiagnosticsText.Flush()
+                Heron.modCommon.DiagnosticsText = swFile
+            End Sub)
+        Return Text.Encoding.UTF8.GetString(msLog.ToArray())
+    End Function
+
     <Fact>
-    Public Sub BatteryShowsNoneOnThisMachine()
-        Dim frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblBattery), Heron.frmIMSH019)
+    Public Sub BatteryShowsNoneOnThisMachineInBothColumns()
+        Dim frm As Heron.frmIMSH019 = Nothing
+        Dim pszLogged = LoggedDuring(Sub() frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblBattery), Heron.frmIMSH019))
         Assert.Equal("0", TextOf(frm.txtBatteries))
         Assert.Equal("none", TextOf(frm.txtBatteryStatus))
+        Assert.Equal("No Battery Status|-1 seconds|100", TextOf(frm.txtChargeStatus) & "|" & TextOf(frm.txtFullLifetime) & "|" & TextOf(frm.txtLifePercent))
+        Const pszSupplies = "/sys/class/power_supply"
+        Dim arrOnline = If(Directory.Exists(pszSupplies), Directory.GetDirectories(pszSupplies), {}).
+            Select(Function(pszSupply) File.Exists(pszSupply & "/online") AndAlso File.ReadAllText(pszSupply & "/online").Trim() = "1").ToArray()
+        Assert.Equal(If(arrOnline.Length = 0, "unknown", If(arrOnline.Contains(True), "Online", "Offline")), TextOf(frm.txtPowerLineStatus))
+        Assert.Contains("H019-01", pszLogged)
+        Assert.DoesNotContain("H019-36", pszLogged)
     End Sub
 
     <Fact>
@@ -102,6 +123,8 @@ Public Class DiagnosticsTests
         Assert.True(CInt(TextOf(frm.txtMemory)) > 0)
         Assert.Equal(TextOf(Run(Function() Forms.frmIMSH008.txtCores)), TextOf(frm.txtCores))
         Assert.Equal(Lines(frm.lstTasks).Count.ToString(), TextOf(frm.txtTasks))
+        Assert.Equal(Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER"), TextOf(frm.txtProcessorDesc))
+        Assert.Matches("^\S+( \(64-bit\))? Family \d+ Model \w+ (Stepping|Revision) \w+, \S+$", TextOf(frm.txtProcessorDesc))
     End Sub
 
     <Fact>
