@@ -79,8 +79,22 @@ Namespace Global.System.Management
             colFound.Instances.Add(objNew)
         End Sub
 
-        Private Shared Function ReadText(pszPath As String) As String
+        ''' <summary>A file of /proc or /sys without its line end; "" where there is none.</summary>
+        Friend Shared Function ReadText(pszPath As String) As String
             Return If(File.Exists(pszPath), File.ReadAllText(pszPath).Trim(), "")
+        End Function
+
+        ''' <summary>The fields of each processor of /proc/cpuinfo, in its order.</summary>
+        Friend Shared Function ReadCpuInfo() As List(Of Dictionary(Of String, String))
+            Dim lstCpus As New List(Of Dictionary(Of String, String))
+            For Each pszBlock In Regex.Split(ReadText("/proc/cpuinfo"), "\n\s*\n")
+                Dim dicCpu As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                For Each mField As Match In Regex.Matches(pszBlock, "^([^:\n]+?)\s*:\s*(.*)$", RegexOptions.Multiline)
+                    dicCpu(mField.Groups(1).Value.Trim()) = mField.Groups(2).Value.Trim()
+                Next
+                If dicCpu.ContainsKey("processor") Then lstCpus.Add(dicCpu)
+            Next
+            Return lstCpus
         End Function
 
         ''' <summary>
@@ -91,12 +105,7 @@ Namespace Global.System.Management
         Private Shared Sub AddProcessors(colFound As ManagementObjectCollection)
             Dim arrEdxFlags = "fpu vme de pse tsc msr pae mce cx8 apic - sep mtrr pge mca cmov pat pse36 pn clflush - dts acpi mmx fxsr sse sse2 ss ht tm ia64 pbe".Split(" "c)
             Dim dicPackages As New SortedDictionary(Of String, List(Of Dictionary(Of String, String)))
-            For Each pszBlock In Regex.Split(ReadText("/proc/cpuinfo"), "\n\s*\n")
-                Dim dicCpu As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-                For Each mField As Match In Regex.Matches(pszBlock, "^([^:\n]+?)\s*:\s*(.*)$", RegexOptions.Multiline)
-                    dicCpu(mField.Groups(1).Value.Trim()) = mField.Groups(2).Value.Trim()
-                Next
-                If Not dicCpu.ContainsKey("processor") Then Continue For
+            For Each dicCpu In ReadCpuInfo()
                 Dim pszPackage = If(dicCpu.ContainsKey("physical id"), dicCpu("physical id"), "0")
                 If Not dicPackages.ContainsKey(pszPackage) Then dicPackages(pszPackage) = New List(Of Dictionary(Of String, String))
                 dicPackages(pszPackage).Add(dicCpu)

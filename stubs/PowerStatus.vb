@@ -76,7 +76,7 @@ Namespace Global.System.Windows.Forms
             Dim arrSupplies = Directory.GetDirectories(pszFolder)
             Array.Sort(arrSupplies)
             If arrSupplies.Length > 0 Then PowerLineStatus = PowerLineStatus.Offline
-            Dim ReadText = Function(pszSupply As String, pszName As String) If(File.Exists(Path.Combine(pszSupply, pszName)), File.ReadAllText(Path.Combine(pszSupply, pszName)).Trim(), "")
+            Dim ReadText = Function(pszSupply As String, pszName As String) Global.System.Management.ManagementObjectSearcher.ReadText(pszSupply & "/" & pszName)
             ' Backwards, so that the values left are those of the first battery.
             For Each pszSupply In arrSupplies.Reverse()
                 If ReadText(pszSupply, "type") <> "Battery" Then

@@ -1,9 +1,6 @@
 ' Stand-in for the environment variable PROCESSOR_IDENTIFIER, which Windows sets for every process
 ' and Linux does not; GetProcessingResources reads it as the processor's description. The start
 ' sets it, where the machine has none, from the first processor of /proc/cpuinfo.
-Imports System.IO
-Imports System.Text.RegularExpressions
-
 Module ProcessorIdentifier
 
     ''' <summary>
@@ -13,11 +10,10 @@ Module ProcessorIdentifier
     ''' Revision 301, ARM").
     ''' </summary>
     Public Sub SetProcessorIdentifier()
-        If Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER") <> "" OrElse Not File.Exists("/proc/cpuinfo") Then Return
-        Dim dicCpu As New Dictionary(Of String, String)
-        For Each mField As Match In Regex.Matches(Regex.Split(File.ReadAllText("/proc/cpuinfo"), "\n\s*\n")(0), "^([^:\n]+?)\s*:\s*(.*)$", RegexOptions.Multiline)
-            dicCpu(mField.Groups(1).Value.Trim()) = mField.Groups(2).Value.Trim()
-        Next
+        If Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER") <> "" Then Return
+        Dim lstCpus = Global.System.Management.ManagementObjectSearcher.ReadCpuInfo()
+        If lstCpus.Count = 0 Then Return
+        Dim dicCpu = lstCpus(0)
         Dim Field = Function(pszName As String) If(dicCpu.ContainsKey(pszName), dicCpu(pszName), "0")
         Dim pszIdentifier As String
         If dicCpu.ContainsKey("vendor_id") Then
