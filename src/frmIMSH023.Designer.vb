@@ -155,7 +155,7 @@ Partial Class frmIMSH023
         Me.txtAvailable.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.txtAvailable.Font = New System.Drawing.Font("Palatino Linotype", 12.0!)
         Me.txtAvailable.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.txtAvailable.Location = New System.Drawing.Point(385, 152)
+        Me.txtAvailable.Location = New System.Drawing.Point(837, 152)
         Me.txtAvailable.Margin = New System.Windows.Forms.Padding(5, 5, 5, 5)
         Me.txtAvailable.MaxLength = 0
         Me.txtAvailable.Name = "txtAvailable"
@@ -254,7 +254,7 @@ Partial Class frmIMSH023
         Me.txtMemory.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.txtMemory.Font = New System.Drawing.Font("Palatino Linotype", 12.0!)
         Me.txtMemory.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.txtMemory.Location = New System.Drawing.Point(837, 152)
+        Me.txtMemory.Location = New System.Drawing.Point(385, 152)
         Me.txtMemory.Margin = New System.Windows.Forms.Padding(5, 5, 5, 5)
         Me.txtMemory.MaxLength = 0
         Me.txtMemory.Name = "txtMemory"

@@ -121,7 +121,10 @@ Public Class DiagnosticsTests
     <Fact>
     Public Sub TasksShowMemoryAndProcessor()
         Dim frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblTasks), Heron.frmIMSH023)
-        Assert.True(CInt(TextOf(frm.txtMemory)) > 0)
+        Dim txtBeside = Function(lblRow As Label) Run(Function() frm.Controls.OfType(Of TextBox).Where(Function(txtBox) txtBox.Top = lblRow.Top AndAlso txtBox.Left >= lblRow.Right).OrderBy(Function(txtBox) txtBox.Left).First())
+        Dim intTotal = CInt(TextOf(txtBeside(frm.lblMemory)))
+        Assert.Equal(CInt(New Devices.ComputerInfo().TotalPhysicalMemory / 1048576), intTotal)
+        Assert.True(CInt(TextOf(txtBeside(frm.lblAvailable))) <= intTotal)
         Assert.Equal(TextOf(Run(Function() Forms.frmIMSH008.txtCores)), TextOf(frm.txtCores))
         Assert.Equal(Lines(frm.lstTasks).Count.ToString(), TextOf(frm.txtTasks))
         Assert.Equal(Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER"), TextOf(frm.txtProcessorDesc))
