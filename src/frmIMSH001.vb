@@ -524,6 +524,7 @@ Public Class frmIMSH001
             txtMessage.Text = pszErrorText
             pszErrorText = "H001-045 " & pszSQL
             WriteDiagnostics()
+            Err.Clear()
         Else
             pszErrorText = "H001-048 Shopping list ID " & pintH001ShoppingListID & " deleted"
             txtMessage.Text = pszErrorText
@@ -550,8 +551,12 @@ Public Class frmIMSH001
         'close the local database
         cn.Close()
 
+        Dim pszH001Message As String = txtMessage.Text
+
         'refresh the list view
         FillTheListView()
+
+        If txtMessage.Text = "" Then txtMessage.Text = pszH001Message
 
     End Sub
     Private Sub picMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picMenu.Click
