@@ -145,6 +145,7 @@ Public Class frmIMSH003
 			If Err.Number <> 0 Then
 				pszErrorText = "H003-15 " & Err.Number & " " & Err.Description
 				WriteDiagnostics()
+				Err.Clear()
 			End If
 		Else
 			pszErrorText = "H003-0018 Shopping List not found ID = " & txtShoppingListID.Text
@@ -195,7 +196,7 @@ Public Class frmIMSH003
 				' BinarySearch only works because the NG query above sorts arrNutrientGroupCodes
 				' by cc_common_value. A negative result means the code was not found, and the row
 				' then shows its raw group code.
-				pintH003Index = Array.BinarySearch(arrNutrientGroupCodes, Trim(rcdH003(0).Item(0).ToString))
+				If arrNutrientGroupCodes IsNot Nothing Then pintH003Index = Array.BinarySearch(arrNutrientGroupCodes, Trim(rcdH003(0).Item(0).ToString))
 				If pintH003Index < 0 Then
 					pasH003(0) = Trim(rcdH003(0).Item(0).ToString)
 					pszErrorText = "H003-018 no type NG common code for " & rcdH003(0).Item(0).ToString
