@@ -196,6 +196,9 @@ Public Class frmIMSH004
         On Error Resume Next
         Dim cmdDataCommand As OleDbCommand      'SQL statement
         Dim dtrDataReader As OleDbDataReader
+        If lstGroupItems.SelectedIndex() < 0 Then
+            Exit Sub
+        End If
         pintH004NutrientID = arrNutrientIDs(lstGroupItems.SelectedIndex())
         ' A nutrient ID of 0 is treated as no nutrient, and the lists are left as they were.
         If pintH004NutrientID = 0 Then
@@ -206,6 +209,8 @@ Public Class frmIMSH004
         End If
         txtMessage.Text = ""
         lstShoppingLists.Items.Clear()
+        picUpdate.Enabled = False
+        txtUpdate.Enabled = False
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then
             Exit Sub
@@ -269,13 +274,13 @@ Public Class frmIMSH004
     Private Sub lstShoppingLists_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstShoppingLists.Click
         On Error Resume Next
         pintH004ShoppingListID = arrShoppingListIDs(lstShoppingLists.SelectedIndex())
-        picUpdate.Enabled = True
-        txtUpdate.Enabled = True
         If Err.Number <> 0 Then
             pszErrorText = "H004-045 " & CStr(Err.Number) & " " & Err.Description
             WriteDiagnostics()
             Exit Sub
         End If
+        picUpdate.Enabled = True
+        txtUpdate.Enabled = True
     End Sub
     Private Sub txtMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMenu.Click
         Call picMenu_Click(picMenu, New System.EventArgs())
