@@ -179,6 +179,9 @@ Public Class frmIMSH005
 	Private Sub lstGroups_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstGroups.SelectedIndexChanged
         On Error Resume Next
 
+        If lstGroups.SelectedIndex < 0 Then
+            Exit Sub
+        End If
         txtMessage.Text = ""
 		pszH005NutrientGroup = arrNutrientGroupCodes(lstGroups.SelectedIndex)
 		txtGroupCode.Text = pszH005NutrientGroup
@@ -199,9 +202,11 @@ Public Class frmIMSH005
         Dim cmd As System.Data.OleDb.OleDbCommand
 		Dim rs As System.Data.OleDb.OleDbDataReader
 
+        Dim pszSavedMessage As String
         pintH005NutrientID = 0
-		txtMessage.Text = ""
+		pszSavedMessage = txtMessage.Text
 		lstGroupItems.Items.Clear()
+		txtMessage.Text = pszSavedMessage
 		OpenLocalDatabaseConnection()
 		If pszDatabaseStatus = "none" Then
 			Exit Sub
@@ -424,6 +429,11 @@ Public Class frmIMSH005
         Dim cmd As System.Data.OleDb.OleDbCommand
         Dim rs As System.Data.OleDb.OleDbDataReader
         txtMessage.Text = ""
+        If Len(Trim(pszH005NutrientGroup)) = 0 Then
+            pszErrorText = "H005-093 Please select a group"
+            txtMessage.Text = pszErrorText
+            Exit Sub
+        End If
         pszCleanString = Trim(txtNutrientDescription.Text)
         CleanTheString()
         txtNutrientDescription.Text = pszCleanString
@@ -627,7 +637,7 @@ Public Class frmIMSH005
     End Sub
 	
 	''' <summary>
-	''' Deletes the selected nutrient. It refuses when the nutrient is on the logged-in user's
+	''' Deletes the selected nutrient. It refuses when the nutrient is on any user's
 	''' shopping lists. Otherwise it removes the NU description row first, then the tblNutrients
 	''' row.
 	''' </summary>
@@ -647,11 +657,10 @@ Public Class frmIMSH005
         End If
         pszSQL = "SELECT ky_shopping_list_nutrient_id "
         pszSQL = pszSQL & "FROM tblShoppingListNutrients,tblShoppingLists "
-        ' Both IDs are numeric variables, so they are concatenated into the SQL rather than passed
-        ' as parameters.
+        ' The ID is a numeric variable, so it is concatenated into the SQL rather than passed
+        ' as a parameter.
         pszSQL = pszSQL & "WHERE ky_nutrient_id = " & pintH005NutrientID & " "
-        ' The check covers only shopping lists whose ky_user_id is the logged-in user.
-        pszSQL = pszSQL & "AND ky_user_id = " & pintLoggedUserID & " "
+        ' The check covers the shopping lists of every user.
         pszSQL = pszSQL & "AND tblShoppingListNutrients.ky_shopping_list_id = "
         pszSQL = pszSQL & "tblShoppingLists.ky_shopping_list_id "
         cmd = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
@@ -682,9 +691,9 @@ Public Class frmIMSH005
         pszSQL = pszSQL & "AND cc_common_value = ?"
         cmd = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
         cmd.Parameters.AddWithValue("?", If(pszDefaultLanguage, ""))
-        ' The description row is found by the code currently in txtNutrientCode. The nutrient row
+        ' The description row is found by the selected nutrient's code. The nutrient row
         ' further down is found by its ID.
-        cmd.Parameters.AddWithValue("?", Trim(txtNutrientCode.Text))
+        cmd.Parameters.AddWithValue("?", arrNutrientCodes(lstGroupItems.SelectedIndex))
         pintH005Index = cmd.ExecuteNonQuery
         If Err.Number <> 0 Then
             pszErrorText = "H005-117 " & Err.Number & " " & Err.Description
@@ -730,8 +739,7 @@ Public Class frmIMSH005
         Dim cmd As System.Data.OleDb.OleDbCommand
         Dim rs As System.Data.OleDb.OleDbDataReader
         txtMessage.Text = ""
-        ' A group must be selected. The row to update, however, is chosen by the code in
-        ' txtGroupCode.
+        ' A group must be selected, and the row to update is chosen by that selection.
         If Len(Trim(pszH005NutrientGroup)) = 0 Then
             pszErrorText = "H005-126 Please select a group"
             txtMessage.Text = pszErrorText
@@ -798,7 +806,7 @@ Public Class frmIMSH005
         ' code.
         cmd.Parameters.AddWithValue("?", Trim(txtGroupDescription.Text))
         cmd.Parameters.AddWithValue("?", If(pszDefaultLanguage, ""))
-        cmd.Parameters.AddWithValue("?", Trim(txtGroupCode.Text))
+        cmd.Parameters.AddWithValue("?", pszH005NutrientGroup)
         pintH005Index = cmd.ExecuteNonQuery
         If Err.Number <> 0 Then
             pszErrorText = "H005-141 " & Err.Number & " " & Err.Description
@@ -903,7 +911,7 @@ Public Class frmIMSH005
         cmd = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
         cmd.Parameters.AddWithValue("?", Trim(txtNutrientDescription.Text))
         cmd.Parameters.AddWithValue("?", If(pszDefaultLanguage, ""))
-        cmd.Parameters.AddWithValue("?", Trim(txtNutrientCode.Text))
+        cmd.Parameters.AddWithValue("?", arrNutrientCodes(lstGroupItems.SelectedIndex))
         pintH005Index = cmd.ExecuteNonQuery
         If Err.Number <> 0 Then
             pszErrorText = "H005-168 " & Err.Number & " " & Err.Description
@@ -914,8 +922,8 @@ Public Class frmIMSH005
             cn.Close()
             Exit Sub
         End If
-        ' The glycemic index is updated by the selected ID, while the description is updated by
-        ' the code typed in txtNutrientCode.
+        ' The glycemic index is updated by the selected ID, and the description by the selected
+        ' nutrient's code.
         pszSQL = "UPDATE tblNutrients SET int_glycemic_index = ?"
         pszSQL = pszSQL & " WHERE ky_nutrient_id = " & pintH005NutrientID
         cmd = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
