@@ -41,6 +41,7 @@ Partial Public Class frmIMSH006
         Dim pszSearch As String
         Dim pMSearcher As ManagementObjectSearcher
         Dim pObject As ManagementObject
+        Dim pCollection As ManagementObjectCollection
 
         On Error Resume Next
         WindowState = FormWindowState.Normal
@@ -85,7 +86,8 @@ Partial Public Class frmIMSH006
             WriteDiagnostics()
         Else
 
-            For Each pObject In pMSearcher.Get()
+            pCollection = pMSearcher.Get()
+            For Each pObject In pCollection
 
                 pszAdapter = pObject("Name").ToString
 
@@ -96,6 +98,7 @@ Partial Public Class frmIMSH006
                 End If
 
                 lstConnections.Items.Add(pszAdapter)
+                pObject.Dispose()
                 ' Clearing per adapter means the H006-06 check below sees only errors raised by
                 ' the enumeration itself.
                 Err.Clear()
@@ -106,6 +109,7 @@ Partial Public Class frmIMSH006
                 pszErrorText = "H006-06 " & Err.Number & " " & Err.Description
                 WriteDiagnostics()
             End If
+            pCollection.Dispose()
 
             ' ListView.Clear drops columns as well as items, so the columns are added again on
             ' every activation without duplicating.
@@ -150,6 +154,7 @@ Partial Public Class frmIMSH006
             End If
 
         End If
+        pMSearcher.Dispose()
 
     End Sub
 

@@ -26,6 +26,7 @@ Namespace Global.System.Management
     End Class
 
     Public Class ManagementObject
+        Inherits System.ComponentModel.Component
         Public ReadOnly Property Properties As New PropertyDataCollection()
 
         Default Public ReadOnly Property Item(propertyName As String) As Object
@@ -36,7 +37,7 @@ Namespace Global.System.Management
     End Class
 
     Public Class ManagementObjectCollection
-        Implements IEnumerable(Of ManagementObject)
+        Implements IEnumerable(Of ManagementObject), IDisposable
         Friend ReadOnly Instances As New List(Of ManagementObject)
 
         Public Function GetEnumerator() As IEnumerator(Of ManagementObject) Implements IEnumerable(Of ManagementObject).GetEnumerator
@@ -46,9 +47,14 @@ Namespace Global.System.Management
         Private Function GetEnumeratorUntyped() As IEnumerator Implements IEnumerable.GetEnumerator
             Return GetEnumerator()
         End Function
+
+        ' The instances hold no outside resource, so there is nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
+        Inherits System.ComponentModel.Component
         Private ReadOnly pszClass As String
 
         Public Sub New(scope As String, queryString As String)
