@@ -317,15 +317,17 @@ Public Class frmIMSH007
             ' Update is disabled again, so a new colour must be picked before the next save.
             picUpdate.Enabled = False
             txtUpdate.Enabled = False
-            txtMessage.Text = "H007-30 Update successful"
             SetColors()
+            txtMessage.Text = "H007-30 Update successful"
         End If
         cn.Close()
 
         ' GetUserPreferences reloads the saved values, so the second SetColors shows the colours
         ' that were just stored.
         Call GetUserPreferences()
+        Dim pszH007Message As String = txtMessage.Text
         Call SetColors()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH007Message
     End Sub
 
     Private Sub frmIMSH007_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseClick
