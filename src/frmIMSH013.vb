@@ -73,7 +73,7 @@ Public Class frmIMSH013
         pszH013StorageCode = ""
         ' The cutoff is 30 days before the current moment, time of day included. Only trips
         ' shopped within that window are listed.
-        Dim pszMinimumDate As String = DateAdd(DateInterval.Day, -30, Now())
+        Dim pszMinimumDate As String = DateAdd(DateInterval.Day, -30, Now()).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         ' get shopping list names for this user
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then
@@ -82,7 +82,7 @@ Public Class frmIMSH013
         pszSQL = "SELECT ch_shopping_list_desc,dt_shopped,ky_shopping_list_id "
         pszSQL = pszSQL & "FROM tblShoppingLists "
         pszSQL = pszSQL & "WHERE ky_user_id = " & pintLoggedUserID & " "
-        ' The cutoff is converted to text by the current regional date format and placed between #
+        ' The cutoff is converted to month/day/year text and placed between #
         ' marks as a date literal.
         pszSQL = pszSQL & "AND dt_shopped >= #" & pszMinimumDate & "# "
         pszSQL = pszSQL & "ORDER BY dt_shopped DESC,ch_shopping_list_desc"
@@ -224,6 +224,7 @@ Public Class frmIMSH013
             End If
             objDataReader.Close()
             lstNutrients.Items.Clear()
+            Err.Clear()
             pszSQL = "SELECT ch_common_desc,ky_shopping_list_nutrient_id "
             pszSQL = pszSQL & "FROM tblShoppingListNutrients,tblNutrients,tblCommonCodes "
             pszSQL = pszSQL & "WHERE ky_shopping_list_id = " & pintH013ShoppingListID & " "
@@ -295,6 +296,9 @@ Public Class frmIMSH013
         txtStoredDate.Text = ""
         txtStoredTime.Text = ""
         txtStorage.Text = ""
+        If lstNutrients.SelectedIndex < 0 Then
+            Exit Sub
+        End If
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then
             Exit Sub
