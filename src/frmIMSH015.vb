@@ -355,6 +355,7 @@ Public Class frmIMSH015
         txtCooking.Text = ""
         txtDuration.Text = ""
         txtNotes.Text = ""
+        pszH015CookCode = ""
 
         Call OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then Exit Sub
