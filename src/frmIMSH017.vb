@@ -102,6 +102,9 @@ Public Class frmIMSH017
     End Sub
     Private Sub lstColors_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstColors.SelectedIndexChanged
         On Error Resume Next
+        If lstColors.SelectedIndex < 0 Then
+            Exit Sub
+        End If
         pszH017Color = Trim(lstColors.Text)
         lblSample.Visible = True
         picSample.Visible = True
