@@ -58,6 +58,9 @@ Public Class frmIMSH018
         lstCountries.BackColor = Color.FromArgb(pintEnabledRed, pintEnabledGreen, pintEnabledBlue)
         ' This must run before the defaults are copied into the boxes and working codes below.
         GetUserPreferences()    ' procedure in modCommon.vb
+        lstContinents.Items.Clear()
+        lstCountries.Items.Clear()
+        lstSubCountries.Items.Clear()
         ' The boxes show the stored codes until the loops below find a matching description.
         txtContinent.Text = pszDefaultContinent
         txtCountry.Text = pszDefaultCountry
@@ -67,9 +70,6 @@ Public Class frmIMSH018
         pszH018ContinentCode = pszDefaultContinent
         pszH018CountryCode = pszDefaultCountry
         pszH018SubCountry = pszDefaultSubCountry
-        lstContinents.Items.Clear()
-        lstCountries.Items.Clear()
-        lstSubCountries.Items.Clear()
         OpenLocalDatabaseConnection()   ' procedure in modCommon.vb
         If pszDatabaseStatus = "none" Then
         Else
@@ -335,6 +335,8 @@ Public Class frmIMSH018
     Private Sub txtLoad_Click(eventSender As Object, eventArgs As EventArgs) Handles txtLoad.Click
         On Error Resume Next
         Dim intLoadIndex As Integer       ' index of the country being loaded
+        Dim arrContinentCodes() As String ' load copy of the continent codes, apart from the list array
+        Dim arrCountryCodes() As String   ' load copy of the country codes, apart from the list array
         Dim SQLcm As OleDbCommand         ' command object 
         Dim dbRs As OleDbDataReader       ' result from executing the command object
         OpenLocalDatabaseConnection()   ' procedure in modCommon.vb
@@ -410,6 +412,7 @@ Public Class frmIMSH018
                                 WriteDiagnostics()
                             End If
                         Else
+                            dbRs.Close()
                             pszErrorText = "H018-90 No CO common code for CN = " & arrCountryCodes(intLoadIndex)
                             WriteDiagnostics()
                             txtMessage.Text = pszErrorText
