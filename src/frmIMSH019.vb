@@ -120,7 +120,7 @@ Partial Public Class frmIMSH019
             Me.txtDesignCapacity.Text = pintBatteryDesignCapacity & " " & "milliwatt hours"
         Else
             Me.txtDesignVoltage.Text = pintBatteryDesignVoltage & " " & "milivoltios"
-            Me.txtDesignCapacity.Text = pintBatteryDesignCapacity & " " & "horas milivatios"
+            Me.txtDesignCapacity.Text = pintBatteryDesignCapacity & " " & "milivatios hora"
         End If ' now localized
         Me.txtEstimatedCharge.Text = pintBatteryEstimatedChargeRemaining & "%"
 
@@ -149,13 +149,13 @@ Partial Public Class frmIMSH019
             Me.txtEstimatedRun.Text = pintBatteryEstimatedRunTime & " " & "minutes"
             Me.txtTimeToFullCharge.Text = pintBatteryTimeToFullCharge & " " & "minutes"
             Me.txtMaxRechargeTime.Text = pintBatteryMaxRechargeTime & " " & "minutes"
-            Me.txtFullChargeCapacity.Text = pintBatteryFullChargeCapacity & " " & "minutes"
+            Me.txtFullChargeCapacity.Text = pintBatteryFullChargeCapacity & " " & "milliwatt hours"
         Else
             Me.txtExpectedLife.Text = pintBatteryExpectedLife & " " & "minutos"
             Me.txtEstimatedRun.Text = pintBatteryEstimatedRunTime & " " & "minutos"
             Me.txtTimeToFullCharge.Text = pintBatteryTimeToFullCharge & " " & "minutos"
             Me.txtMaxRechargeTime.Text = pintBatteryMaxRechargeTime & " " & "minutos"
-            Me.txtFullChargeCapacity.Text = pintBatteryFullChargeCapacity & " " & "minutos"
+            Me.txtFullChargeCapacity.Text = pintBatteryFullChargeCapacity & " " & "milivatios hora"
         End If ' now localized
         ' The right-hand column comes from a second source, read live from
         ' SystemInformation.PowerStatus. The left-hand column, under the WMI heading, is filled
@@ -163,8 +163,8 @@ Partial Public Class frmIMSH019
         Dim pwr As System.Windows.Forms.PowerStatus = SystemInformation.PowerStatus
         Dim sETxt, sBat As String
         sETxt = "No Battery Status"
-        ' BatteryChargeStatus is a flags value. Only a single flag matches a case below; a
-        ' combined value keeps the default text set above.
+        ' BatteryChargeStatus is a flags value. A single flag matches its own case below; a
+        ' combined value is shown by Case Else from the flags it contains.
         Select Case pwr.BatteryChargeStatus
             Case BatteryChargeStatus.High
                 sETxt = "Battery OK"
@@ -176,6 +176,16 @@ Partial Public Class frmIMSH019
                 sETxt = "Battery Charging"
             Case BatteryChargeStatus.NoSystemBattery, BatteryChargeStatus.Unknown
                 sETxt = "No Battery Status"
+            Case Else
+                If (pwr.BatteryChargeStatus And BatteryChargeStatus.Charging) <> 0 Then
+                    sETxt = "Battery Charging"
+                ElseIf (pwr.BatteryChargeStatus And BatteryChargeStatus.Critical) <> 0 Then
+                    sETxt = "Battery Critical"
+                ElseIf (pwr.BatteryChargeStatus And BatteryChargeStatus.Low) <> 0 Then
+                    sETxt = "Battery Low"
+                ElseIf (pwr.BatteryChargeStatus And BatteryChargeStatus.High) <> 0 Then
+                    sETxt = "Battery OK"
+                End If
         End Select
 
 
