@@ -229,6 +229,9 @@ Partial Public Class frmIMSH020
 		'
 		' 2.0 Prepare for database processing
 		'
+		If lstTables.SelectedIndex < 0 Then
+			Exit Sub
+		End If
 		selectedTable = VB.Trim(lstTables.SelectedItem)
         ' From here on, every exit path closes cn, because the connection was opened by this call.
         Call OpenLocalDatabaseConnection()
@@ -428,9 +431,9 @@ Partial Public Class frmIMSH020
 		' 2.0 Announce processing
 		'
 		pszDocumentFilename = pszFilePath & "\DatabaseDocumentation.txt"
-        ' FileMode.Truncate needs the file to exist already. A missing file fails here just as a
-        ' denied one does, and both are reported as H020-45.
-        fs = New FileStream(pszDocumentFilename, FileMode.Truncate, FileAccess.Write)
+        ' FileMode.Create empties an existing file or creates a missing one. A denied open is
+        ' reported as H020-45.
+        fs = New FileStream(pszDocumentFilename, FileMode.Create, FileAccess.Write)
         If (Err.Number <> 0) Then
             pszErrorText = "H020-45 This user is not authorized to open " & pszDocumentFilename & " for writing " & CStr(Err.Number) & " " & Err.Description
             txtMessage.Text = pszErrorText
