@@ -121,6 +121,7 @@ Public Class frmIMSH021
 
         Me.Cursor = Cursors.Default
         lstValues.Visible = True
+        lstValues.Enabled = True
 
         If Err.Number <> 0 Then
             pszErrorText = "H021-06 " & Err.Number & " " & Err.Description
