@@ -121,9 +121,10 @@ Partial Public Class frmIMSH022
                     Case 3
                         strItems(2) = "left"
                 End Select
-                strItems(3) = objOperatingSystem("Manufacturer").ToString
+                strItems(3) = Convert.ToString(objOperatingSystem("Manufacturer"))
                 lstX = New System.Windows.Forms.ListViewItem(strItems)
                 lstMice.Items.Add(lstX)
+                objOperatingSystem.Dispose()
                 ' Err keeps any error from this pass until cleared, so this one check covers every
                 ' line above. It logs H022-06, shows it, and stops listing the remaining devices.
                 If Err.Number <> 0 Then
@@ -140,6 +141,9 @@ Partial Public Class frmIMSH022
                 txtMessage.Text = pszErrorText
                 Err.Clear()
             End If
+            If objCol IsNot Nothing Then objCol.Dispose()
+            objMice.Dispose()
+            Err.Clear()
         End If
     End Sub
     Private Sub frmIMSH022_Closing(eventSender As Object, eventArgs As CancelEventArgs) Handles MyBase.Closing
