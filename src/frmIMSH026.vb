@@ -137,6 +137,7 @@ Public Class frmIMSH026
             pszErrorText = "H026-09 " & pszSQL
             WriteDiagnostics()
 
+            cn.Close()
             Exit Sub
         End If
 
@@ -166,6 +167,7 @@ Public Class frmIMSH026
                 WriteDiagnostics()
 
                 txtMessage.Text = pszErrorText
+                cn.Close()
                 Exit Sub
             End If
 
@@ -175,6 +177,8 @@ Public Class frmIMSH026
                 WriteDiagnostics()
 
                 txtMessage.Text = pszErrorText
+                fs.Close()
+                cn.Close()
                 Exit Sub
             End If
 
@@ -183,21 +187,17 @@ Public Class frmIMSH026
 
             Dim lszLine As String
             ' For an empty file the loop does not run and the count stays 0.
-            lszLine = Trim(sr.ReadLine())
-
             While (sr.EndOfStream = False)
+                lszLine = Trim(sr.ReadLine())
+
                 liFormLines = liFormLines + 1
 
                 pintH026Index = InStr(lszLine, lszSearch)
                 If (pintH026Index > 0) Then
-                    lintLen = Len(lszLine)
-                    ' Fifteen is the length of the search marker when the form number has 10
-                    ' characters: 2 for "' ", 10 for "frmIMSH026" and 3 for " - ". A later
+                    ' The description starts just after the search marker. A later
                     ' matching line overwrites an earlier description.
-                    lszDescription = Strings.Right(lszLine, lintLen - 15)
+                    lszDescription = Mid(lszLine, pintH026Index + Len(lszSearch))
                 End If
-
-                lszLine = Trim(sr.ReadLine())
 
                 If (Err.Number <> 0) Then
                     pszErrorText = "H026-18 " & CStr(Err.Number) & " " & Err.Description
@@ -266,15 +266,22 @@ Public Class frmIMSH026
             End If
         Next fi
 
-        pszErrorText = "H026-30 forms line count refresh complete"
-        WriteDiagnostics()
+        Dim lszRefreshMessage As String = txtMessage.Text
+        If (lszRefreshMessage = "") Then
+            pszErrorText = "H026-30 forms line count refresh complete"
+            WriteDiagnostics()
 
-        txtMessage.Text = pszErrorText
+            lszRefreshMessage = pszErrorText
+        End If
 
         ' The connection is closed here because FillTheGrid opens its own.
         cn.Close()
 
         FillTheGrid()
+
+        If (txtMessage.Text = "") Then
+            txtMessage.Text = lszRefreshMessage
+        End If
 
     End Sub
 
@@ -316,10 +323,12 @@ Public Class frmIMSH026
                 WriteDiagnostics()
 
                 txtMessage.Text = pszErrorText
+                fs.Close()
             Else                    '   sr is open --- read from it
 
                 OpenLocalDatabaseConnection()
                 If (pszDatabaseStatus = "none") Then
+                    sr.Close()
                     Exit Sub
                 End If
 
@@ -363,7 +372,9 @@ Public Class frmIMSH026
                 cn.Close()
                 sr.Close()
 
-                txtMessage.Text = "H026-45 " & CStr(lintNumberRecords) & " records loaded"
+                If (txtMessage.Text = "") Then
+                    txtMessage.Text = "H026-45 " & CStr(lintNumberRecords) & " records loaded"
+                End If
             End If
         End If
     End Sub
