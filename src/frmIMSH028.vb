@@ -148,6 +148,10 @@ Public Class frmIMSH028
 
         txtMessage.Text = ""
 
+        If lstResponses.SelectedIndex < 0 Then
+            Exit Sub
+        End If
+
         pszH028Response = arrResponses(lstResponses.SelectedIndex)
 
         picAdd.Enabled = True
@@ -229,7 +233,7 @@ Public Class frmIMSH028
 
         pszSQL = "INSERT INTO tblEvents (ky_user_id,dt_start,int_duration,"
         pszSQL = pszSQL & "cc_response,ch_notes_text) VALUES ("
-        pszSQL = pszSQL & pintLoggedUserID & ",#" & pszH028Date & "#,"
+        pszSQL = pszSQL & pintLoggedUserID & ",#" & CDate(pszH028Date).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,"
         pszSQL = pszSQL & CInt(txtDuration.Text) & ",?,"
         pszSQL = pszSQL & "?)"
 
