@@ -447,10 +447,9 @@ Public Class frmIMSH030
         pszSQL = pszSQL & "AND ch_location_county = ? "
         pszSQL = pszSQL & "AND ch_location_city = ? "
         ' Only rows whose date window holds the current moment are listed, so deleted rows are
-        ' left out. Now is written as text inside # delimiters, in the current culture's date
-        ' format.
-        pszSQL = pszSQL & "AND dt_start <= #" & Now & "# "
-        pszSQL = pszSQL & "AND dt_end >= #" & Now & "# "
+        ' left out. Now is written as text inside # delimiters, in month-first date format.
+        pszSQL = pszSQL & "AND dt_start <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_end >= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
         pszSQL = pszSQL & "ORDER BY ch_location_desc"
 
         'get the data
@@ -527,7 +526,14 @@ Public Class frmIMSH030
 
         txtMessage.Text = ""
         ' The list position is mapped to its ID here. When nothing is selected, SelectedIndex is
-        ' -1 and the lookup raises an error, which is logged as H030-59.
+        ' -1, so Update and Delete are disabled and no lookup is made.
+        If lstAddresses.SelectedIndex < 0 Then
+            txtUpdate.Enabled = False
+            picUpdate.Enabled = False
+            picDelete.Enabled = False
+            txtDelete.Enabled = False
+            Exit Sub
+        End If
         pintH030LocationID = arrLocationIDs(lstAddresses.SelectedIndex)
         txtAddress.Text = Trim(lstAddresses.Text)
         txtUpdate.Enabled = True
@@ -633,7 +639,7 @@ Public Class frmIMSH030
         ' FillTheLocationsList until it is deleted. The URL and street columns are stored as a
         ' single space.
         pszSQL = pszSQL & "ch_location_desc,ch_location_street) VALUES (#12/31/9999#,"
-        pszSQL = pszSQL & CStr(pintLoggedUserID) & ",#" & Now & "#,?"
+        pszSQL = pszSQL & CStr(pintLoggedUserID) & ",#" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,?"
         pszSQL = pszSQL & ",' ',?,?"
         pszSQL = pszSQL & ",?,' ')"
 
@@ -685,7 +691,7 @@ Public Class frmIMSH030
         If pszDatabaseStatus = "none" Then Exit Sub
 
         'backdate by 1 minute to kill this row
-        Response = DateAdd(DateInterval.Minute, -1, Now)
+        Response = DateAdd(DateInterval.Minute, -1, Now).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
         'build the SQL
         pszSQL = "UPDATE tblLocations SET dt_end = #" & Response & "# "
