@@ -313,7 +313,12 @@ Public Class frmIMSH031
         On Error Resume Next
 
         ' arrNutrientID2s has the same order as lstGroupItems. When nothing is selected,
-        ' SelectedIndex is -1, and the error that raises is logged by the check below.
+        ' SelectedIndex is -1, and Add is disabled until an item is picked.
+        If lstGroupItems.SelectedIndex < 0 Then
+            picAdd.Enabled = False
+            txtAdd.Enabled = False
+            Exit Sub
+        End If
         pintH031NutrientID2 = arrNutrientID2s(lstGroupItems.SelectedIndex)
 
         picAdd.Enabled = True
