@@ -162,10 +162,13 @@ Partial Public Class frmIMSH032
     Private Sub chkFilter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkFilter.Click
         On Error Resume Next
         txtMessage.Text = ""
-        ' Checking the box does not refilter. Only unchecking it clears the response filter and
-        ' reloads.
+        ' Checking the box filters by the selected response, if any. Unchecking it clears the
+        ' response filter and reloads.
         If chkFilter.Checked = False Then
             pszH032Response = ""
+            FillTheEventsList()
+        ElseIf lstResponses.SelectedIndex >= 0 Then
+            pszH032Response = arrResponses(lstResponses.SelectedIndex)
             FillTheEventsList()
         End If
         If Err.Number <> 0 Then
@@ -181,14 +184,18 @@ Partial Public Class frmIMSH032
         ' Clear removes the columns as well as the items, so the columns are added back on every
         ' refill.
         lstEvents.Clear()
+        txtDelete.Enabled = False
+        picDelete.Enabled = False
+        txtUpdate.Enabled = False
+        picUpdate.Enabled = False
         lstEvents.Columns.Add("Date", 105, HorizontalAlignment.Left)
         lstEvents.Columns.Add("Time", 65, HorizontalAlignment.Left)
         lstEvents.Columns.Add("Duration", 90, HorizontalAlignment.Left)
         lstEvents.Columns.Add("Response", 150, HorizontalAlignment.Left)
         lstEvents.Columns.Add("Notes", 117, HorizontalAlignment.Left)
-        ' The from bound starts one second after midnight, so an event stamped exactly 00:00:00 on
-        ' the from date is not listed.
-        pszH032FromDate = txtFromDate.Text & " 00:00:01"
+        ' The from bound starts at midnight, so an event stamped exactly 00:00:00 on the from date
+        ' is listed.
+        pszH032FromDate = txtFromDate.Text & " 00:00:00"
         ' IsDate and CDate parse with the current culture. The boxes are filled with
         ' FormatDateTime ShortDate in that same culture, so the default values always parse.
         If IsDate(pszH032FromDate) Then
@@ -207,7 +214,7 @@ Partial Public Class frmIMSH032
             Exit Sub
         End If
         ' The result is the count of minute boundaries between the bounds. For the same date on
-        ' both sides it is 1439 (00:00:01 to 23:59:59), so a one-day range passes. Only a from
+        ' both sides it is 1439 (00:00:00 to 23:59:59), so a one-day range passes. Only a from
         ' date after the to date gives a negative value.
         pintH032Index = DateDiff(DateInterval.Minute, CDate(pszH032FromDate), CDate(pszH032ToDate))
         If pintH032Index < 0 Then
@@ -296,9 +303,13 @@ Partial Public Class frmIMSH032
     ' POST: the appropriate delete and update buttons are enabled
     Private Sub lstEvents_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstEvents.SelectedIndexChanged
         On Error Resume Next
-        ' A deselect also raises this event with no selection. The buttons stay enabled and
+        ' A deselect also raises this event with no selection. The buttons are disabled then, and
         ' pintH032EventID keeps the last selected row's ID.
         If lstEvents.SelectedItems.Count < 1 Then
+            txtDelete.Enabled = False
+            picDelete.Enabled = False
+            txtUpdate.Enabled = False
+            picUpdate.Enabled = False
             Exit Sub
         End If
         txtDelete.Enabled = True
@@ -411,6 +422,7 @@ Partial Public Class frmIMSH032
         WriteAnExportLine()
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then
+            ExportText.Close()
             Exit Sub
         End If
         ' Unlike the screen list, this query has no date or response filter and sorts oldest
@@ -432,14 +444,15 @@ Partial Public Class frmIMSH032
             pszErrorText = "H032-60 " & pszSQL
             WriteDiagnostics()
             cn.Close()
+            ExportText.Close()
             Exit Sub
         End If
         If dr.HasRows Then
             Do While dr.Read() = True
                 Dim pszX As String = FormatDateTime(CDate(dr.Item(0).ToString), DateFormat.ShortDate) & ","
                 pszX = pszX & FormatDateTime(CDate(dr.Item(0).ToString), DateFormat.ShortTime) & ","
-                pszX = pszX & Trim(dr.Item(1).ToString) & "," & Trim(dr.Item(2).ToString) & ","
-                pszX = pszX & Trim(dr.Item(3).ToString) & ","
+                pszX = pszX & QuoteExportField(Trim(dr.Item(1).ToString)) & "," & Trim(dr.Item(2).ToString) & ","
+                pszX = pszX & QuoteExportField(Trim(dr.Item(3).ToString)) & ","
                 pszH032ExportLine = pszX
                 WriteAnExportLine()
                 ' The count is of data rows only. The header lines are not counted.
@@ -475,6 +488,16 @@ Partial Public Class frmIMSH032
             WriteDiagnostics()
         End If
     End Sub
+
+    ''' <summary>
+    ''' A field holding a comma is wrapped in double quotes so it stays one column.
+    ''' </summary>
+    Private Function QuoteExportField(ByVal pszField As String) As String
+        If InStr(pszField, ",") > 0 Then
+            Return """" & Replace(pszField, """", """""") & """"
+        End If
+        Return pszField
+    End Function
 
     Private Sub picMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picMenu.Click
         Hide()
