@@ -212,6 +212,15 @@ Partial Public Class frmIMSH033
 		On Error Resume Next
 		' The list position maps straight onto arrSyndromeIDs, since both were filled in the same
 		' order.
+		If lstSyndromes.SelectedIndices.Count = 0 Then
+			pintH033SyndromeID = 0
+			pszH033SyndromeDescription = ""
+			cmdAssociateGenes.Enabled = False
+			cmdAssociateGenes.BackColor = System.Drawing.Color.FromArgb(pintDisabledRed, pintDisabledGreen, pintDisabledBlue)
+			cmdUpdateSyndrome.Enabled = False
+			cmdUpdateSyndrome.BackColor = System.Drawing.Color.FromArgb(pintDisabledRed, pintDisabledGreen, pintDisabledBlue)
+			Exit Sub
+		End If
 		pintH033SyndromeID = arrSyndromeIDs(lstSyndromes.SelectedIndices.Item(0))
 		pszH033SyndromeDescription = Trim(lstSyndromes.Text)
 
