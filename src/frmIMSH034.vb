@@ -217,9 +217,9 @@ Public Class frmIMSH034
             Exit Sub
         End If
 
-        ' Val gives a Double, and assigning it to an Integer rounds half to even: "12.5" becomes
+        ' CDbl gives a Double, and assigning it to an Integer rounds half to even: "12.5" becomes
         ' 12 and "13.5" becomes 14.
-        iIncidence = Val(txtIncidence.Text)
+        iIncidence = CDbl(txtIncidence.Text)
         If iIncidence < 0 Then
             pszErrorText = "H034-33 Incidence must be numeric and between 0 and 999,999"
             txtMessage.Text = pszErrorText
@@ -269,6 +269,8 @@ Public Class frmIMSH034
         dr.Close()
         pszSQL = "INSERT INTO tblSyndromes(cc_category,ch_syndrome_desc,num_incidence,ch_abbreviation) VALUES (?,?,?,?)"
 
+        txtGenes.Enabled = False
+        picGenes.Enabled = False
         pszH034SyndromeDesc = Trim(txtDescription.Text)
 
         cmd = New OleDbCommand(pszSQL, cn)
