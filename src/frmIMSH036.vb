@@ -230,6 +230,7 @@ Public Class frmIMSH036
 		On Error Resume Next
 		
 		' SelectedIndex is -1 when nothing is selected, and it is not a valid index into arrCodes.
+		If lstCategories.SelectedIndex < 0 Then Exit Sub
 		pszH036CategoryCode = arrCodes(lstCategories.SelectedIndex)
 		Call FillTheGrid()
 		
