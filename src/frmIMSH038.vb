@@ -125,7 +125,7 @@ Public Class frmIMSH038
         lstGenes.Columns.Add("Region", 90, HorizontalAlignment.Left)
 
         OpenLocalDatabaseConnection()
-        If pszDatabaseStatus = "none" Then Exit Sub
+        If pszDatabaseStatus = "none" Then lstGenes.Visible = True : Exit Sub
         pszSQL = "SELECT ch_gene_desc,ch_syndrome_desc,int_chromosome,ch_region_desc "
         pszSQL = pszSQL & "FROM tblSyndromes,tblSyndromeGenes "
         pszSQL = pszSQL & "WHERE tblSyndromes.ky_syndrome_id = tblSyndromeGenes.ky_syndrome_id "
@@ -145,6 +145,7 @@ Public Class frmIMSH038
             pszErrorText = "H038-12 " & pszSQL
             WriteDiagnostics()
             cn.Close()
+            lstGenes.Visible = True
             Exit Sub
         Else
             While dbReader1.Read()
