@@ -146,10 +146,10 @@ Public Class frmIMSH040
                 ' adds 3.
                 tintUsers = tintUsers + CInt(trdData.Item(3).ToString)
 
-                ' Change detection depends on the ORDER BY. Within one category a new syndrome or
-                ' gene sorts above the prior one. A row whose text compares lower under VB rules
-                ' than the stored prior is not counted.
-                If Trim(trdData.Item(0).ToString) > tszPriorCategory Then
+                ' Change detection depends on the ORDER BY. Within one category the rows of one
+                ' syndrome or gene are adjacent, so any text that differs from the stored prior
+                ' starts a new one.
+                If Trim(trdData.Item(0).ToString) <> tszPriorCategory Then
                     tintCategories = tintCategories + 1
                     tszPriorCategory = Trim(trdData.Item(0).ToString)
                     tintSyndromes = tintSyndromes + 1
@@ -158,12 +158,12 @@ Public Class frmIMSH040
                     tintGenes = tintGenes + 1
                     tszPriorSyndromeDesc = Trim(trdData.Item(1).ToString)
                     tszPriorGeneDesc = Trim(trdData.Item(2).ToString)
-                ElseIf Trim(trdData.Item(1).ToString) > tszPriorSyndromeDesc Then
+                ElseIf Trim(trdData.Item(1).ToString) <> tszPriorSyndromeDesc Then
                     tintSyndromes = tintSyndromes + 1
                     tintGenes = tintGenes + 1
                     tszPriorSyndromeDesc = Trim(trdData.Item(1).ToString)
                     tszPriorGeneDesc = Trim(trdData.Item(2).ToString)
-                ElseIf Trim(trdData.Item(2).ToString) > tszPriorGeneDesc Then
+                ElseIf Trim(trdData.Item(2).ToString) <> tszPriorGeneDesc Then
                     tintGenes = tintGenes + 1
                     tszPriorGeneDesc = Trim(trdData.Item(2).ToString)
                 End If
