@@ -400,6 +400,8 @@ Public Class frmIMSH041
         Else
             picDelete.Enabled = False
             txtDelete.Enabled = False
+            picChanges.Enabled = False
+            txtChanges.Enabled = False
             txtMessage.Text = "H041-93 Delete successful"
         End If
 
