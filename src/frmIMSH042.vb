@@ -309,7 +309,7 @@ Public Class frmIMSH042
 			
 		End If
 		
-		' The check is needed because the incidence text is spliced straight into the UPDATE
+		' The check is needed because the incidence value is spliced straight into the UPDATE
 		' statement below.
 		If Not IsNumeric(txtIncidence.Text) Then
 			
@@ -320,8 +320,8 @@ Public Class frmIMSH042
 		End If
 		
 		Dim pintIncidence As Integer
-		' The range is checked on the value after Val and CInt. For example, "12.6" becomes 13.
-		pintIncidence = CInt(Val(txtIncidence.Text))
+		' The range is checked on the value after CInt. For example, "12.6" becomes 13.
+		pintIncidence = CInt(txtIncidence.Text)
 		
 		If pintIncidence < 0 Then
 			
@@ -404,7 +404,7 @@ Public Class frmIMSH042
 		' The "?" markers are category, description, abbreviation. The AddWithValue calls below
 		' must stay in that order.
 		pszSQL = "UPDATE tblSyndromes SET cc_category = ?,ch_syndrome_desc = ?,"
-		pszSQL = pszSQL & "num_incidence = " & txtIncidence.Text & ",ch_abbreviation = ? "
+		pszSQL = pszSQL & "num_incidence = " & pintIncidence & ",ch_abbreviation = ? "
 		pszSQL = pszSQL & "WHERE ky_syndrome_id = " & pintH042SyndromeID
 		
 		Dim cmdH042B1 As New OleDb.OleDbCommand(pszSQL, cn)
