@@ -100,8 +100,8 @@ Public Class frmIMSH044
         pszSQL = pszSQL & "ORDER BY dt_consumed"
         cmdGly = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
         cmdGly.Parameters.AddWithValue("@user_id", pintLoggedUserID)
-        ' The range runs from 00:00:01 through 23:59:59 of the entered day.
-        cmdGly.Parameters.Add("@from", System.Data.OleDb.OleDbType.Date).Value = CDate(txtDate.Text & " 00:00:01")
+        ' The range runs from 00:00:00 through 23:59:59 of the entered day.
+        cmdGly.Parameters.Add("@from", System.Data.OleDb.OleDbType.Date).Value = CDate(txtDate.Text & " 00:00:00")
         cmdGly.Parameters.Add("@to", System.Data.OleDb.OleDbType.Date).Value = CDate(txtDate.Text & " 23:59:59")
         ' Appending an empty string turns a Nothing language into "", so the parameter always has
         ' a value.
