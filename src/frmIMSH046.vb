@@ -11,6 +11,7 @@ Public Class frmIMSH046
     Dim pszH048EntryType As String
     Dim pszH046Text As String
     Dim arrEntryTypes() As String
+    Dim pblnH046InsertFailed As Boolean
 
     Private Sub frmIMSH046_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -133,6 +134,7 @@ Public Class frmIMSH046
         On Error Resume Next
 
         txtMessage.Text = ""
+        If lstTypes.SelectedIndex < 0 Then Exit Sub
         ' arrEntryTypes is parallel to lstTypes because both are filled in the same loop. A list
         ' index maps straight to its code.
         pszH048EntryType = arrEntryTypes(lstTypes.SelectedIndex)
@@ -202,6 +204,7 @@ Public Class frmIMSH046
         rdrDiaries.Close()
         cn.Close()
 
+        pblnH046InsertFailed = False
         ' Blank lines are skipped and do not consume a sequence number.
         If Len(Trim(txt01.Text)) > 0 Then
             pszH046Text = Trim(txt01.Text)
@@ -220,7 +223,7 @@ Public Class frmIMSH046
             pszErrorText = "H046-24 " & Err.Number & " " & Err.Description
             WriteDiagnostics()
             txtMessage.Text = pszErrorText
-        Else
+        ElseIf Not pblnH046InsertFailed Then
             pszErrorText = "H046-27 diary text(s) added"
             txtMessage.Text = pszErrorText
         End If
@@ -253,6 +256,7 @@ Public Class frmIMSH046
         pintH046Index = cmdDiaries.ExecuteNonQuery
 
         If Err.Number <> 0 Then
+            pblnH046InsertFailed = True
             pszErrorText = "H046-30 " & Err.Number & " " & Err.Description
             WriteDiagnostics()
             txtMessage.Text = pszErrorText
