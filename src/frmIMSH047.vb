@@ -127,14 +127,14 @@ Partial Public Class frmIMSH047
             pszDates(pintH047Index - 1) = pszFirstDate
             pszFirstDate = DateAdd(DateInterval.Day, 1, CDate(pszFirstDate))
         Next pintH047Index
-        ' The query runs from one second past midnight on day 1 to one second past midnight on day
+        ' The query runs from midnight on day 1 up to, but not including, midnight on day
         ' 1 of the next month.
-        pszFirstDate = pintH047Month & "/01/" & pintH047Year & " 00:00:01"
+        pszFirstDate = pintH047Month & "/01/" & pintH047Year & " 00:00:00"
         ' For December the upper bound rolls over to 1 January of the following year.
         If pintH047Month < 12 Then
-            pszLastDate = pintH047Month + 1 & "/01/" & pintH047Year & " 00:00:01"
+            pszLastDate = pintH047Month + 1 & "/01/" & pintH047Year & " 00:00:00"
         Else
-            pszLastDate = "01/01/" & pintH047Year + 1 & " 00:00:01"
+            pszLastDate = "01/01/" & pintH047Year + 1 & " 00:00:00"
         End If
         Call OpenLocalDatabaseConnection()
         ' Without a database connection the missing-days list is left as it was.
@@ -143,7 +143,7 @@ Partial Public Class frmIMSH047
         End If
         pszSQL = "SELECT DISTINCT(dt_diary) AS szDate FROM tblDiaries "
         pszSQL = pszSQL & "WHERE dt_diary >= #" & pszFirstDate & "# "
-        pszSQL = pszSQL & "AND dt_diary <= #" & pszLastDate & "# "
+        pszSQL = pszSQL & "AND dt_diary < #" & pszLastDate & "# "
         pszSQL = pszSQL & "GROUP BY dt_diary ORDER BY dt_diary "
         Dim SelectCommand As OleDbCommand = New OleDbCommand(pszSQL, cn)
         Dim DatumReader As OleDbDataReader
