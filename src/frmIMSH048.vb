@@ -153,6 +153,9 @@ Public Class frmIMSH048
 
 		' arrEntryTypes is filled in the same loop and order as lstTypes, so the list position
 		' maps to the table value.
+		If lstTypes.SelectedIndex < 0 Then
+			Exit Sub
+		End If
 		pszH048EntryType = arrEntryTypes(lstTypes.SelectedIndex)
 		txtType.Text = Trim(lstTypes.Text)
 
@@ -198,9 +201,8 @@ Public Class frmIMSH048
 		cm = New OleDbCommand(pszSQL, cn)
 		' As above, a Nothing entry type is sent as an empty string.
 		cm.Parameters.AddWithValue("@type", pszH048EntryType & "")
-		' The range starts at 00:00:01 on the starting date, one second after midnight, rather
-		' than at midnight itself.
-		cm.Parameters.Add("@start", OleDbType.Date).Value = CDate(Trim(txtStartingDate.Text)).Date.AddSeconds(1)
+		' The range starts at midnight on the starting date.
+		cm.Parameters.Add("@start", OleDbType.Date).Value = CDate(Trim(txtStartingDate.Text)).Date
 		' Adding 86399 seconds (24 * 3600 - 1) ends the range at 23:59:59 on the ending date, so
 		' entries from that whole day are included.
 		cm.Parameters.Add("@end", OleDbType.Date).Value = CDate(Trim(txtEndingDate.Text)).Date.AddSeconds(86399)
