@@ -207,6 +207,8 @@ Public Class frmIMSH049
         ' Clear also removes the columns, so they are added again on every fill. Their order must
         ' match the indexes of arrString.
         lstEvents.Clear()
+        picUpdate.Enabled = False
+        txtUpdate.Enabled = False
         lstEvents.Columns.Add("Date", 80, HorizontalAlignment.Right)
         lstEvents.Columns.Add("Time", 60, HorizontalAlignment.Right)
         lstEvents.Columns.Add("Duration", 80, HorizontalAlignment.Right)
@@ -234,10 +236,10 @@ Public Class frmIMSH049
         ' A blank or non-numeric ID raises an error here, leaving Err set. The check after
         ' ExecuteReader then reports it and exits.
         cmd.Parameters.Add("@StudentID", OleDbType.Integer).Value = CInt(txtStudentID.Text)
-        ' The bounds run from 00:00:01 on the start day through 23:59:59 on the end day. For
-        ' example, a start of 3/4 and an end of 3/10 cover 3/4 00:00:01 to 3/10 23:59:59.
+        ' The bounds run from 00:00:00 on the start day through 23:59:59 on the end day. For
+        ' example, a start of 3/4 and an end of 3/10 cover 3/4 00:00:00 to 3/10 23:59:59.
         cmd.Parameters.Add("@EndDate", OleDbType.Date).Value = CDate(txtEndDate.Text & " 23:59:59")
-        cmd.Parameters.Add("@StartDate", OleDbType.Date).Value = CDate(txtStartDate.Text & " 00:00:01")
+        cmd.Parameters.Add("@StartDate", OleDbType.Date).Value = CDate(txtStartDate.Text & " 00:00:00")
         dr = cmd.ExecuteReader
 
         If Err.Number <> 0 Then
