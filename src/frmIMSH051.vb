@@ -144,6 +144,8 @@ Public Class frmIMSH051
             Exit Sub
         End If
 
+        dr.Close()
+
         'populate pain severity list
         pszSQL = "SELECT cc_common_value,ch_common_desc FROM tblCommonCodes "
         pszSQL = pszSQL & "WHERE cc_common_type = 'PS' AND cc_language = ? "
