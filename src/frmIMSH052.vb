@@ -197,7 +197,7 @@ Public Class frmIMSH052
         ' OleDb matches parameters by position, not by name. They must be added in the order of
         ' the ? marks: language, student ID, end date, start date, location.
         cm.Parameters.AddWithValue("@EndDate", CDate(txtEndDate.Text & " 23:59:59"))
-        cm.Parameters.AddWithValue("@StartDate", CDate(txtStartDate.Text & " 00:00:01"))
+        cm.Parameters.AddWithValue("@StartDate", CDate(txtStartDate.Text & " 00:00:00"))
         cm.Parameters.AddWithValue("@Location", pszH052PainLocation)
         rs = cm.ExecuteReader
         If Err.Number <> 0 Then
