@@ -211,7 +211,7 @@ Partial Public Class frmIMSH053
         ' OLE DB matches "?" placeholders by position, not by name, so these parameters must be
         ' added in the same order as the placeholders: language, student, end, start, level.
         cmdPain.Parameters.AddWithValue("@endDate", CDate(txtEndDate.Text & " 23:59:59"))
-        cmdPain.Parameters.AddWithValue("@startDate", CDate(txtStartDate.Text & " 00:00:01"))
+        cmdPain.Parameters.AddWithValue("@startDate", CDate(txtStartDate.Text & " 00:00:00"))
         cmdPain.Parameters.AddWithValue("@painLevel", "" & pszH053PainSeverity)
         drwPain = cmdPain.ExecuteReader
         If Err.Number <> 0 Then
