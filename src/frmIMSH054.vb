@@ -64,14 +64,14 @@ Public Class frmIMSH054
         Me.txtSpeechRate.Text = pintSpeechRate
         Me.txtSpeechVolume.Text = pintSpeechVolume
         Me.txtSpeechVoice.Text = pszSpeechVoice
-        ' Holds the voice chosen on this screen. pszSpeechVoice changes only after a successful
-        ' update, so each activation discards an unsaved list choice.
-        pszH054SpeechVoice = pszSpeechVoice
         Me.txtStudentID.Text = pintStudentID
         Me.txtStudentName.Text = Trim(pszStudentName)
         ' Activated fires every time the form regains focus, so the list is cleared first to avoid
         ' adding the voices again.
         Me.lstVoices.Items.Clear()
+        ' Holds the voice chosen on this screen. pszSpeechVoice changes only after a successful
+        ' update, so each activation discards an unsaved list choice.
+        pszH054SpeechVoice = pszSpeechVoice
 
         ' The SAPI object is late bound. The description text shown in the list is what gets saved
         ' as the voice.
