@@ -88,7 +88,7 @@ Public Class frmIMSH059
                 ' Rows arrive sorted by description and then by ID, so this keeps only the first
                 ' (lowest) ID for each description and skips repeats. strOldChecklist starts
                 ' empty, so a row whose trimmed description is empty is never added.
-                If Trim(h059_dr(0).ToString) > strOldChecklist Then
+                If Trim(h059_dr(0).ToString) <> strOldChecklist Then
                     lstLists.Items.Add(Trim(h059_dr(0).ToString))
                     ' The array grows in step with lstLists, so a list index is also the index of
                     ' its checklist ID.
