@@ -267,6 +267,11 @@ Public Class frmIMSH05A
         On Error Resume Next
         txtMessage.Text = ""
         ' This is the last of the three codes, so Add is enabled only from here.
+        If lstChecklistTypes.SelectedIndex < 0 OrElse lstLanguages.SelectedIndex < 0 OrElse lstMartialArts.SelectedIndex < 0 Then
+            txtAdd.Enabled = False
+            picAdd.Enabled = False
+            Exit Sub
+        End If
         pszH05AChecklistType = arrChecklistTypes(lstChecklistTypes.SelectedIndex)
         txtAdd.Enabled = True
         picAdd.Enabled = True
