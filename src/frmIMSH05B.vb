@@ -104,8 +104,11 @@ Partial Public Class frmIMSH05B
         Exit Sub
       End If
     Else
-      ' No row was read, so the martial art, type and language fields keep whatever values an
-      ' earlier activation gave them. The queries below and the delete use those values.
+      ' No row was read, so the martial art, type and language fields are cleared and the delete
+      ' stays disabled.
+      pszH05BMartialArt = ""
+      pszH05BType = ""
+      pszH05BLanguage = ""
       pszErrorText = "H05B-09 No checklist found for this student " & pintStudentID & " and language " & pszDefaultLanguage & " ID = " & txtChecklistID.Text
       WriteDiagnostics()
       txtMessage.Text = pszErrorText
@@ -165,7 +168,7 @@ Partial Public Class frmIMSH05B
     ' set up the columns
     lstItems.Columns.Add("Sequence", 100, HorizontalAlignment.Right)
     lstItems.Columns.Add("Description", 500, HorizontalAlignment.Left)
-    ' The items are selected by student, martial art, checklist type and the session default
+    ' The items are selected by student, martial art, checklist type and the checklist's own
     ' language, not by the checklist ID.
     pszSQL = "SELECT int_sequence,ch_checklist_desc FROM tblStudentChecklists "
     pszSQL = pszSQL & "WHERE ky_student_id = " & pintStudentID & " "
@@ -175,7 +178,7 @@ Partial Public Class frmIMSH05B
     ' Keeps the rows in checklist order for display.
     pszSQL = pszSQL & "ORDER BY int_sequence"
     oCmd = New System.Data.OleDb.OleDbCommand(pszSQL, cn)
-    oCmd.Parameters.AddWithValue("@language", If(pszDefaultLanguage, ""))
+    oCmd.Parameters.AddWithValue("@language", If(pszH05BLanguage, ""))
     oCmd.Parameters.AddWithValue("@martialart", If(pszH05BMartialArt, ""))
     oCmd.Parameters.AddWithValue("@type", If(pszH05BType, ""))
     oReader = oCmd.ExecuteReader()
@@ -215,8 +218,8 @@ Partial Public Class frmIMSH05B
     oReader.Close()
     cn.Close()
     ' The connection is already closed here. The delete handler opens its own connection.
-    picDelete.Enabled = True
-    txtDelete.Enabled = True
+    picDelete.Enabled = (pszH05BLanguage <> "")
+    txtDelete.Enabled = picDelete.Enabled
     If Err.Number <> 0 Then
       pszErrorText = "H05B-33 " & Err.Number & " " & Err.Description
       WriteDiagnostics()
