@@ -162,8 +162,8 @@ Partial Public Class frmIMSH05C
             ' pszH05CMartialArt keeps the code for the later queries.
             pszH05CMartialArt = Trim(Reader.Item(1).ToString)
             pszH05CType = Trim(Reader.Item(2).ToString)
-            ' This is the checklist's own language code. Export filters on it, while the item list
-            ' below filters on pszDefaultLanguage.
+            ' This is the checklist's own language code. Export and the item list below both
+            ' filter on it.
             pszH05CLanguage = Trim(Reader.Item(3).ToString)
             If Err.Number Then
                 pszErrorText = "H05C-06 " & Err.Number & " " & Err.Description
@@ -186,6 +186,9 @@ Partial Public Class frmIMSH05C
             ' Clears any pending error so a missing checklist does not trip the next Err.Number
             ' check.
             Err.Clear()
+            pszH05CLanguage = ""
+            pszH05CMartialArt = ""
+            pszH05CType = ""
         End If
         Reader.Close()
 
@@ -254,7 +257,7 @@ Partial Public Class frmIMSH05C
         pszSQL = pszSQL & "ORDER BY int_sequence"
 
         oCmd = New OleDb.OleDbCommand(pszSQL, cn)
-        oCmd.Parameters.AddWithValue("?", If(pszDefaultLanguage, ""))
+        oCmd.Parameters.AddWithValue("?", If(pszH05CLanguage, ""))
         oCmd.Parameters.AddWithValue("?", If(pszH05CMartialArt, ""))
         oCmd.Parameters.AddWithValue("?", If(pszH05CType, ""))
         Reader = oCmd.ExecuteReader()
@@ -378,6 +381,8 @@ Partial Public Class frmIMSH05C
                 pszErrorText = "H05C-39 This filename already exists " & txtFilename.Text
                 txtMessage.Text = pszErrorText
                 WriteDiagnostics()
+                Reader.Close()
+                cn.Close()
                 Exit Sub
             Else
                 ' Create mode would replace an existing file, so the existence check above is what
@@ -387,6 +392,8 @@ Partial Public Class frmIMSH05C
                     pszErrorText = "H05C-42 This user is not authorized to create " & txtFilename.Text & " for writing " & Err.Number & " " & Err.Description
                     txtMessage.Text = pszErrorText
                     WriteDiagnostics()
+                    Reader.Close()
+                    cn.Close()
                     Exit Sub
                 End If
 
@@ -395,6 +402,8 @@ Partial Public Class frmIMSH05C
                     pszErrorText = "H05C-45 " & Err.Number & " " & Err.Description
                     txtMessage.Text = pszErrorText
                     WriteDiagnostics()
+                    Reader.Close()
+                    cn.Close()
                     Exit Sub
                 End If
             End If
