@@ -127,6 +127,7 @@ Public Class frmIMSH05D
         Call OpenLocalDatabaseConnection()
         ' With no connection, the handler stops without a message or updated counts.
         If pszDatabaseStatus = "none" Then
+            pobjStreamReader.Close()
             Exit Sub
         End If
 
@@ -149,10 +150,10 @@ Public Class frmIMSH05D
                 Exit While
             End If
 
-            ' Mid caps each remaining segment at 90 characters, so anything past that is dropped.
+            ' Mid takes the whole rest of the line after each comma.
             ' Example: "7,123,KA,EN,Bow twice,5,TX,img.png" gives KA, EN, "Bow twice", 5, TX and
             ' img.png.
-            pszDescription = VB.Mid(pszDots, pintImportRows + 1, 90)
+            pszDescription = VB.Mid(pszDots, pintImportRows + 1)
 
             pintImportRows = InStr(1, pszDescription, ",")
 
@@ -164,14 +165,14 @@ Public Class frmIMSH05D
                 Exit While
             End If
 
-            pszDots = VB.Mid(pszDescription, pintImportRows + 1, 90)
+            pszDots = VB.Mid(pszDescription, pintImportRows + 1)
 
             ' The third and fourth fields are taken as exactly two characters, with the comma
             ' assumed to be at position 3.
             pszStudent = VB.Mid(pszDots, 1, 2)
-            pszDescription = VB.Mid(pszDots, 4, 90)
+            pszDescription = VB.Mid(pszDots, 4)
             pszLanguage = VB.Mid(pszDescription, 1, 2)
-            pszDots = VB.Mid(pszDescription, 4, 90)
+            pszDots = VB.Mid(pszDescription, 4)
 
             ' The search starts at position 4, so a comma within the first three characters of
             ' this field is not taken as its end.
@@ -187,7 +188,7 @@ Public Class frmIMSH05D
 
             pszType = VB.Mid(pszDots, 1, pintImportRows - 1)
 
-            pszDescription = VB.Mid(pszDots, pintImportRows + 1, 90)
+            pszDescription = VB.Mid(pszDots, pintImportRows + 1)
 
             pintImportRows = InStr(1, pszDescription, ",")
 
@@ -201,12 +202,12 @@ Public Class frmIMSH05D
 
             pszSeq = VB.Mid(pszDescription, 1, pintImportRows - 1)
 
-            pszDots = VB.Mid(pszDescription, pintImportRows + 1, 90)
+            pszDots = VB.Mid(pszDescription, pintImportRows + 1)
 
             ' pszFileName is reused here as a field value. The path is no longer held after this
             ' point.
             pszFileName = VB.Mid(pszDots, 1, 2)
-            pszDescription = VB.Mid(pszDots, 4, 90)
+            pszDescription = VB.Mid(pszDots, 4)
 
             ' Under On Error Resume Next, any earlier failure leaves Err set and exits the loop
             ' here without counting an error.
