@@ -132,6 +132,9 @@ Partial Public Class frmIMSH05E
             txtMessage.Text = pszErrorText
             pszErrorText = "H05E-09 " & pszSQL
             WriteDiagnostics()
+            pszH05EMartialArt = ""
+            pszH05ELanguage = ""
+            pszH05EChecklistType = ""
             ' Under On Error Resume Next, Err keeps its value until cleared, so it is reset here
             ' so later checks don't report a stale error.
             Err.Clear()
@@ -358,8 +361,10 @@ Partial Public Class frmIMSH05E
             Else
                 szItemFilename = pszFilePath & "\Images\" & arrItemImageFilenames(i)
             End If
-            Clipboard.SetImage(Image.FromFile(szItemFilename))
+            Dim imgItem As System.Drawing.Image = Image.FromFile(szItemFilename)
+            Clipboard.SetImage(imgItem)
             rtbPackingList.Paste()
+            imgItem.Dispose()
             Clipboard.SetText(vbNewLine)
             rtbPackingList.Paste()
             j = j + 1
