@@ -122,6 +122,9 @@ Partial Public Class frmIMSH05F
                 txtMessage.Text = pszErrorText
                 pszErrorText = "H05F-09 " & pszSQL
                 WriteDiagnostics()
+                pszH05FMartialArt = ""
+                pszH05FLanguage = ""
+                pszH05FChecklistType = ""
                 ' Err is cleared so the later Err.Number checks only reflect steps that run after
                 ' this one.
                 Err.Clear()
@@ -324,9 +327,9 @@ Partial Public Class frmIMSH05F
         pszSQL = pszSQL & "ch_checklist_desc,int_sequence,cc_checklist_type,ch_item_image_filename) VALUES ("
         pszSQL = pszSQL & pintStudentID & ",?,"
         pszSQL = pszSQL & "?,?,"
-        ' The sequence text goes into the SQL as typed, and the image filename is always stored as
-        ' 'none'.
-        pszSQL = pszSQL & Trim(txtSequence.Text) & ",?,'none')"
+        ' The sequence goes into the SQL as the validated whole number, and the image filename is
+        ' always stored as 'none'.
+        pszSQL = pszSQL & CInt(txtSequence.Text) & ",?,'none')"
         Dim cmd As New OleDbCommand(pszSQL, cn)
         cmd.Parameters.AddWithValue("@MartialArt", Trim(pszH05FMartialArt))
         cmd.Parameters.AddWithValue("@Language", Trim(pszH05FLanguage))
