@@ -47,14 +47,17 @@ Partial Public Class frmIMSH060
         WriteDiagnostics()
         ' The stored value "none" means no image; the comparison is case-sensitive and shows
         ' White.jpg instead.
+        Dim oldImage As System.Drawing.Image = picItem.Image
         If Trim(txtItemImageFilename.Text) = "none" Then
             picItem.Image = Image.FromFile(pszFilePath & "\Images\White.jpg")
         Else
             picItem.Image = Image.FromFile(pszFilePath & "\Images\" & txtItemImageFilename.Text)
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot picItem.Image Then oldImage.Dispose()
         If Err.Number <> 0 Then
             pszErrorText = "H060-18 " & Err.Number & " " & Err.Description
             WriteDiagnostics()
+            Err.Clear()
         End If
         Dim di As IO.DirectoryInfo = New IO.DirectoryInfo(pszItemImagePath)
         ' Every file in the folder is listed, not only pictures; if the folder is missing, the
@@ -77,11 +80,13 @@ Partial Public Class frmIMSH060
         On Error Resume Next
         txtMessage.Text = ""
         txtItemImageFilename.Text = Trim(lstFilenames.Text)
+        Dim oldImage As System.Drawing.Image = picItem.Image
         If Trim(txtItemImageFilename.Text) = "none" Then
             picItem.Image = Image.FromFile(pszFilePath & "\Images\White.jpg")
         Else
             picItem.Image = Image.FromFile(pszFilePath & "\Images\" & txtItemImageFilename.Text)
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot picItem.Image Then oldImage.Dispose()
         ' Update is enabled even when the preview failed to load.
         picUpdate.Enabled = True
         txtUpdate.Enabled = True
