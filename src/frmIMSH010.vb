@@ -250,7 +250,7 @@ Public Class frmIMSH010
 		' Only active users, those with dt_end later than now, count as duplicates. Now goes into
 		' the SQL as its string form between # delimiters, so the database must read that date
 		' format.
-		pszSQL = pszSQL & "AND dt_end > #" & Now & "#"
+		pszSQL = pszSQL & "AND dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
 		cmd = New OleDbCommand(pszSQL, cn)
 		' OLE DB binds parameters by position, not by name, so they must be added in the order of
 		' the ? marks: first, last, middle.
@@ -282,7 +282,7 @@ Public Class frmIMSH010
 		RDR.Close()
 
 		'check for existing user logon
-		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now & "# AND ch_user_logon = ?"
+		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND ch_user_logon = ?"
 		cmd = New OleDbCommand(pszSQL, cn)
 		cmd.Parameters.AddWithValue("@logon", Trim(Me.txtLogon.Text))
 		RDR = cmd.ExecuteReader
@@ -312,7 +312,7 @@ Public Class frmIMSH010
 		pszSQL = pszSQL & "ch_first_name,ch_middle_name,ch_last_name) VALUES ("
 		' 12/31/9999 is the open end date. Every query here keeps only rows with dt_end after now,
 		' so a new user shows at once, and disabling only has to move dt_end to now.
-		pszSQL = pszSQL & "#" & Now & "#, #12/31/9999#,?,"
+		pszSQL = pszSQL & "#" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, #12/31/9999#,?,"
 		pszSQL = pszSQL & "?,?,"
 		pszSQL = pszSQL & "?,?)"
 		cmd = New OleDbCommand(pszSQL, cn)
@@ -352,7 +352,7 @@ EventExitSub:
         End If
         ' The row is kept. Setting dt_end to now drops it from every dt_end > now query on this
         ' screen, including the duplicate checks, so its names and logon can be used again.
-        pszSQL = "UPDATE tblUsers SET dt_end = # " & Now() & "# WHERE ky_user_id = " & pintH010UserID
+        pszSQL = "UPDATE tblUsers SET dt_end = # " & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ky_user_id = " & pintH010UserID
         Dim cmd = New OleDbCommand(pszSQL, cn)
         cmd.ExecuteNonQuery()
         If Err.Number <> 0 Then
@@ -402,7 +402,7 @@ EventExitSub:
         End If
         pszSQL = "SELECT ch_first_name,ch_middle_name,ch_last_name,ch_user_logon,ky_user_id "
         pszSQL = pszSQL & "FROM tblUsers "
-        pszSQL = pszSQL & "WHERE dt_end > #" & Now() & "# ORDER BY ch_last_name,ch_first_name "
+        pszSQL = pszSQL & "WHERE dt_end > #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# ORDER BY ch_last_name,ch_first_name "
         cmd = New OleDbCommand(pszSQL, cn)
         RDR = cmd.ExecuteReader
         If Err.Number <> 0 Then
@@ -518,7 +518,7 @@ EventExitSub:
 		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE ch_first_name = ? AND ch_last_name = "
 		pszSQL = pszSQL & "? AND ch_middle_name = ? "
 		' Excludes the user being edited, so keeping the same names is not taken as a duplicate.
-		pszSQL = pszSQL & "AND dt_end > #" & Now & "# AND ky_user_id <> " & pintH010UserID
+		pszSQL = pszSQL & "AND dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND ky_user_id <> " & pintH010UserID
 		cmd = New OleDbCommand(pszSQL, cn)
 		cmd.Parameters.AddWithValue("@first", Trim(Me.txtFirstName.Text))
 		cmd.Parameters.AddWithValue("@last", Trim(Me.txtLastName.Text))
@@ -547,7 +547,7 @@ EventExitSub:
 		RDR.Close()
 
 		'check for existing user logon
-		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now & "# "
+		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
 		pszSQL = pszSQL & "AND ch_user_logon = ? "
 		' Excludes the user being edited, so keeping the same logon is not taken as a duplicate.
 		pszSQL = pszSQL & "AND ky_user_id <> " & pintH010UserID

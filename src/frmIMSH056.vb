@@ -298,9 +298,9 @@ Partial Public Class frmIMSH056
         oReader.Close()
         pszSQL = "INSERT INTO tblUserMutations (ky_user_gene_id,cc_mutation_type,ch_mutation_desc,dt_start) "
         pszSQL = pszSQL & "VALUES (?,?,?,#"
-        ' Now is joined into the SQL in its default string form between # delimiters, so the
-        ' literal follows the machine's date format.
-        pszSQL = pszSQL & Now & "#)"
+        ' Now is joined into the SQL in month/day/year form between # delimiters, as the
+        ' database reads such a literal.
+        pszSQL = pszSQL & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
         oCmd = New OleDb.OleDbCommand(pszSQL, cn)
         ' OleDb binds ? parameters by position, so this order must match the column list of the
         ' insert, which differs from the order used in the duplicate check.
