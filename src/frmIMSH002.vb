@@ -359,6 +359,7 @@ Public Class frmIMSH002
     End Sub
     Private Sub lstLocations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLocations.SelectedIndexChanged
         On Error Resume Next
+        If lstLocations.SelectedIndex < 0 Then Exit Sub
         txtMessage.Text = ""
         ' The selected row's position is used as the index into arrLocationIDs, which holds the ID
         ' for each lstLocations entry in the same order. Any change that sorts, filters or inserts

@@ -138,11 +138,12 @@ Public Class frmIMSH010
     End Sub
     Private Sub lstRoles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstRoles.SelectedIndexChanged
         On Error Resume Next
+        If Me.lstRoles.SelectedIndex < 0 Then Exit Sub
         Me.txtAdd.Enabled = True
         Me.picAdd.Enabled = True
         ' arrUserRoles holds the codes in the same order as the descriptions shown in lstRoles, so
-        ' the selected index gives the code to store. With no selection the index is -1, the
-        ' lookup fails and H010-15 is reported.
+        ' the selected index gives the code to store. With no selection the index is -1 and the
+        ' handler has already left, so Add stays as it was.
         pszH010UserRole = arrUserRoles(Me.lstRoles.SelectedIndex)
         If Err.Number <> 0 Then
             pszErrorText = "H010-15 " & Err.Number & " " & Err.Description

@@ -144,8 +144,9 @@ Public Class frmIMSH034
     Private Sub lstCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCategories.SelectedIndexChanged
 
         On Error Resume Next
+        If lstCategories.SelectedIndex < 0 Then Exit Sub
         ' SelectedIndex is the position in both the list and arrCodes. With nothing selected it is
-        ' -1, which raises an error here that is logged as H034-15.
+        ' -1, and the handler has already left above.
         pszH034CategoryCode = arrCodes(lstCategories.SelectedIndex)
 
         txtAdd.Enabled = True

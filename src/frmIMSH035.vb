@@ -140,10 +140,11 @@ Public Class frmIMSH035
 
     Private Sub lstTypes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstTypes.SelectedIndexChanged
         On Error Resume Next
+        If lstTypes.SelectedIndex < 0 Then Exit Sub
         txtAdd.Enabled = True
         picAdd.Enabled = True
-        ' Clearing lstTypes during activation also raises this event with SelectedIndex -1. The
-        ' lookup then fails and the error shows as H035-21.
+        ' Clearing lstTypes during activation also raises this event with SelectedIndex -1, which
+        ' leaves above without enabling Add.
         pszH035GeneType = arrGeneTypes(lstTypes.SelectedIndex)
         If Err.Number <> 0 Then
             pszErrorText = "H035-21 " + CStr(Err.Number) + " " + Err.Description

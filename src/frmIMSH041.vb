@@ -140,6 +140,7 @@ Public Class frmIMSH041
     Private Sub lstGenes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstGenes.SelectedIndexChanged
 
         On Error Resume Next
+        If lstGenes.SelectedIndex < 0 Then Exit Sub
 
         txtMessage.Text = ""
         txtAdd.Enabled = True
@@ -237,6 +238,7 @@ Public Class frmIMSH041
     Private Sub lstUserGenes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstUserGenes.SelectedIndexChanged
 
         On Error Resume Next
+        If lstUserGenes.SelectedIndex < 0 Then Exit Sub
 
         txtMessage.Text = ""
         txtDelete.Enabled = True

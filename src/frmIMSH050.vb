@@ -219,6 +219,7 @@ Partial Public Class frmIMSH050
 	Private Sub lstSeverities_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstSeverities.SelectedIndexChanged
 		
 		On Error Resume Next
+		If lstSeverities.SelectedIndex < 0 Then Exit Sub
 		
 		txtAdd.Enabled = True
 		picAdd.Enabled = True

@@ -218,9 +218,10 @@ Partial Public Class frmIMSH056
 
     Private Sub lstMutations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMutations.SelectedIndexChanged
         On Error Resume Next
+        If lstMutations.SelectedIndices.Count = 0 Then Exit Sub
         ' arrUserMutationIDs lines up with lstMutations by position, as both are filled in the
-        ' same loop. When no item is selected, SelectedIndices(0) raises an error that is logged
-        ' as H056-27.
+        ' same loop. When no item is selected the handler has already left, so Delete is not
+        ' enabled.
         pintH056UserMutationID = arrUserMutationIDs(lstMutations.SelectedIndices(0))
         'enable delete
         picDelete.Enabled = True
@@ -233,6 +234,7 @@ Partial Public Class frmIMSH056
 
     Private Sub lstTypes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTypes.SelectedIndexChanged
         On Error Resume Next
+        If lstTypes.SelectedIndices.Count = 0 Then Exit Sub
         ' The chosen type code is kept in pszH056MutationType for the duplicate check and the
         ' insert, and Add becomes usable only after a type is chosen.
         pszH056MutationType = arrMutationTypes(lstTypes.SelectedIndices(0))

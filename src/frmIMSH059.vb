@@ -132,11 +132,11 @@ Public Class frmIMSH059
 
     Private Sub lstLists_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLists.SelectedIndexChanged
         On Error Resume Next
+        If lstLists.SelectedIndex < 0 Then Exit Sub
         txtMessage.Text = ""
 
         ' This depends on arrChecklistIDs being filled in the same order as lstLists.
-        ' SelectedIndex is -1 when nothing is selected, and the lookup error is then logged as
-        ' H059-015.
+        ' SelectedIndex is -1 when nothing is selected, and the handler has already left then.
         pintH059ChecklistID = arrChecklistIDs(lstLists.SelectedIndex)
         pszH059ChecklistDescription = Trim(lstLists.Text)
 
