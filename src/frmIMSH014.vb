@@ -604,7 +604,9 @@ staleinfo:
 
         '   refill view with who's preparing now
 
+        Dim pszH014Message As String = txtMessage.Text
         FillTheNutrientsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH014Message
 
         If Err.Number <> 0 Then
             pszErrorText = "H014-66 " & Err.Number & " " & Err.Description

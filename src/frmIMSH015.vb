@@ -519,7 +519,9 @@ Public Class frmIMSH015
 
         ' After a save the list is rebuilt. A record whose new cooked time is not after now drops
         ' out under the dt_cooked > Now filter.
+        Dim pszH015Message As String = txtMessage.Text
         Call FillTheNutrientsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH015Message
 
         If Err.Number <> 0 Then
             pszErrorText = "H015-66 " & Err.Number & " " & Err.Description

@@ -303,7 +303,9 @@ Public Class frmIMSH016
         ' Refreshing drops the saved item from the list if its new consumed time is not later than
         ' now. For example, saving 10:00 at 10:05 hides the row, while saving 18:00 keeps it
         ' listed.
+        Dim pszH016Message As String = txtMessage.Text
         Call FillTheNutrientsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH016Message
         If Err.Number <> 0 Then
             pszErrorText = "H016-66 " & CStr(Err.Number) & " " & Err.Description
             Call WriteDiagnostics()

@@ -672,7 +672,9 @@ Public Class frmIMSH030
         cn.Close()
 
         'redisplay the list
+        Dim pszH030Message As String = txtMessage.Text
         FillTheLocationsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH030Message
 
     End Sub
 
@@ -719,7 +721,9 @@ Public Class frmIMSH030
         cn.Close()
 
         'redisplay the list
+        Dim pszH030Message As String = txtMessage.Text
         FillTheLocationsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH030Message
 
     End Sub
 
@@ -823,7 +827,9 @@ Public Class frmIMSH030
         'close the database
         cn.Close()
 
+        Dim pszH030Message As String = txtMessage.Text
         FillTheLocationsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH030Message
 
     End Sub
 

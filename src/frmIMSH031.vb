@@ -444,7 +444,9 @@ Public Class frmIMSH031
         txtAdd.Enabled = False
 
         ' Reloading rebuilds arrNutrientID1s so that the keys match the new row order.
+        Dim pszH031Message As String = txtMessage.Text
         FillTheList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH031Message
     End Sub
 
     Private Sub picDelete_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles picDelete.Click
@@ -472,7 +474,9 @@ Public Class frmIMSH031
 
         cn.Close()
 
+        Dim pszH031Message As String = txtMessage.Text
         FillTheList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH031Message
     End Sub
 
     Private Sub picMenu_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles picMenu.Click
@@ -533,7 +537,9 @@ Public Class frmIMSH031
 
         cn.Close()
 
+        Dim pszH031Message As String = txtMessage.Text
         FillTheList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH031Message
     End Sub
 
     Private Sub frmIMSH031_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

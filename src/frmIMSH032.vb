@@ -367,7 +367,9 @@ Partial Public Class frmIMSH032
         txtUpdate.Enabled = False
         picUpdate.Enabled = False
         ' The list and arrays are rebuilt so the deleted row's ID can no longer be selected.
+        Dim pszH032Message As String = txtMessage.Text
         FillTheEventsList()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH032Message
         Exit Sub
     End Sub
     '--------------------------------------------------------

@@ -348,7 +348,9 @@ Public Class frmIMSH041
 
             cn.Close()
 
+            Dim pszH041Message As String = txtMessage.Text
             Call FillTheUserGenes()
+            If txtMessage.Text = "" Then txtMessage.Text = pszH041Message
 
         End If
 
@@ -409,7 +411,9 @@ Public Class frmIMSH041
 
         cn.Close()
 
+        Dim pszH041Message As String = txtMessage.Text
         Call FillTheUserGenes()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH041Message
 
         If Err.Number <> 0 Then
             pszErrorText = "H041-90 " & Err.Number & " " & Err.Description

@@ -323,7 +323,9 @@ Partial Public Class frmIMSH056
         cn.Close()
 
         'restore the user mutations
+        Dim pszH056Message As String = txtMessage.Text
         GetUserMutations()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH056Message
         If Err.Number <> 0 Then
             pszErrorText = "H056-84 " & CStr(Err.Number) & " " & Err.Description
             WriteDiagnostics()
@@ -361,7 +363,9 @@ Partial Public Class frmIMSH056
         End If
         cn.Close()
 
+        Dim pszH056Message As String = txtMessage.Text
         GetUserMutations()
+        If txtMessage.Text = "" Then txtMessage.Text = pszH056Message
         If Err.Number <> 0 Then
             pszErrorText = "H056-93 " & CStr(Err.Number) & " " & Err.Description
             WriteDiagnostics()
