@@ -95,6 +95,7 @@ Public Class DiagnosticsTests
     <Fact>
     Public Sub DatabaseDocumentListsEachTableAndItsColumns()
         Dim frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblDatabase), Heron.frmIMSH020)
+        File.Delete(Path.Combine(Heron.modCommon.pszFilePath, "DatabaseDocumentation.txt"))
         ClickOn(frm.txtDocument)
         Assert.StartsWith("H020-63", TextOf(frm.txtMessage))
         Dim lstDocument = File.ReadAllLines(Path.Combine(Heron.modCommon.pszFilePath, "DatabaseDocumentation.txt")).Select(Function(line) line.Trim()).ToList()
@@ -144,7 +145,10 @@ Public Class DiagnosticsTests
     Public Sub FormsRefreshRecountsAndLoadFillsTheCodeMap()
         Dim frm = DirectCast(OpenDetail(Function() Forms.frmIMSH008.lblForms), Heron.frmIMSH026)
         ClickOn(frm.txtRefresh)
+        Assert.StartsWith("H026-30", TextOf(frm.txtMessage))
         Assert.Contains(Lines(frm.lstValues), Function(line) line.StartsWith("frmIMSH000|"))
+        Dim intSourceLines = File.ReadAllLines(Path.Combine(Heron.modCommon.pszFilePath, Heron.My.Settings.FormsSourceFolder.Replace("\"c, Path.DirectorySeparatorChar), "frmIMSH026.vb")).Length
+        Assert.Equal(CStr(intSourceLines), Rows("SELECT int_lines FROM tblForms WHERE ch_form_number = 'frmIMSH026'").Single())
         Dim intBefore = CInt(Rows("SELECT COUNT(*) FROM tblFormsCommonCodes").Single())
         ClickOn(frm.txtLoad)
         Dim intLines = File.ReadAllLines(Path.Combine(Heron.modCommon.pszFilePath, "Misc", "FormCommonCodes.txt")).Length

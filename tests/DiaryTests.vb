@@ -73,8 +73,10 @@ Public Class DiaryTests
         Assert.Contains("Strawberry jam", Lines(frm.lstGroupItems))
         Assert.Equal("51", Rows("SELECT int_glycemic_index FROM tblNutrients WHERE cc_nutrition_ingredient = 'Q8'").Single())
         Pick(frm.lstGroupItems, "Butter")
+        TypeInto(frm.txtNutrientCode, "Q8")
         ClickOn(frm.txtDeleteNutrient)
         Assert.Equal({"Strawberry jam"}, Lines(frm.lstGroupItems))
+        Assert.Empty(Rows("SELECT ch_common_desc FROM tblCommonCodes WHERE cc_common_type = 'NU' AND cc_common_value = 'Q9'"))
         Assert.Empty(Rows("SELECT ky_nutrient_id FROM tblNutrients WHERE cc_nutrition_ingredient = 'Q9'"))
     End Sub
 
@@ -216,6 +218,13 @@ Public Class DiaryTests
         TypeInto(frm.txtToDate, "02/13/2025")
         LeaveBox(frm.txtToDate)
         Assert.StartsWith("H032-36", TextOf(frm.txtMessage))
+        ResetToMenu()
+        LogReaction("Rash", "02/13/2025", "00:00", "5", "at midnight")
+        ClickOn(Run(Function() Forms.frmIMSH028.txtView))
+        TypeInto(frm.txtFromDate, "02/13/2025")
+        TypeInto(frm.txtToDate, "02/13/2025")
+        LeaveBox(frm.txtToDate)
+        Assert.Equal({"02/13/2025|00:00|5|Rash|at midnight"}, Lines(frm.lstEvents).Select(Function(line) line.TrimEnd("|"c)))
     End Sub
 
     <Fact>

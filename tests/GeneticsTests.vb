@@ -162,6 +162,8 @@ Public Class GeneticsTests
         Pick(frm.lstUserGenes, "A" & pszTag)
         ClickOn(frm.txtDelete)
         Assert.Equal({"B" & pszTag}, Lines(frm.lstUserGenes).Where(Function(line) line.Contains(pszTag)))
+        Assert.StartsWith("H041-93", TextOf(frm.txtMessage))
+        Assert.False(Run(Function() frm.txtDelete.Enabled OrElse frm.txtChanges.Enabled))
     End Sub
 
     <Fact>
