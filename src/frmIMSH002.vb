@@ -303,8 +303,8 @@ Public Class frmIMSH002
         pszSQL = pszSQL & "AND ch_location_city = ? "
         ' Only locations whose start and end dates span the current moment are listed. Now() is
         ' written into a #...# literal, while the user ID is concatenated directly.
-        pszSQL = pszSQL & "AND dt_start <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_end >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND ky_user_id = " & pintLoggedUserID
+        pszSQL = pszSQL & "AND dt_start <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "AND dt_end >= #" & DateLiteral(Now()) & "# AND ky_user_id = " & pintLoggedUserID
         pszSQL = pszSQL & " ORDER BY ch_location_desc"
         Dim Command87 As OleDbCommand = New OleDbCommand(pszSQL, cn)
         ' OLE DB binds "?" markers by position, not by name, so these three values must stay in

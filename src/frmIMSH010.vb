@@ -251,7 +251,7 @@ Public Class frmIMSH010
 		' Only active users, those with dt_end later than now, count as duplicates. Now goes into
 		' the SQL as its string form between # delimiters, so the database must read that date
 		' format.
-		pszSQL = pszSQL & "AND dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
+		pszSQL = pszSQL & "AND dt_end > #" & DateLiteral(Now) & "#"
 		cmd = New OleDbCommand(pszSQL, cn)
 		' OLE DB binds parameters by position, not by name, so they must be added in the order of
 		' the ? marks: first, last, middle.
@@ -283,7 +283,7 @@ Public Class frmIMSH010
 		RDR.Close()
 
 		'check for existing user logon
-		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND ch_user_logon = ?"
+		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & DateLiteral(Now) & "# AND ch_user_logon = ?"
 		cmd = New OleDbCommand(pszSQL, cn)
 		cmd.Parameters.AddWithValue("@logon", Trim(Me.txtLogon.Text))
 		RDR = cmd.ExecuteReader
@@ -313,7 +313,7 @@ Public Class frmIMSH010
 		pszSQL = pszSQL & "ch_first_name,ch_middle_name,ch_last_name) VALUES ("
 		' 12/31/9999 is the open end date. Every query here keeps only rows with dt_end after now,
 		' so a new user shows at once, and disabling only has to move dt_end to now.
-		pszSQL = pszSQL & "#" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, #12/31/9999#,?,"
+		pszSQL = pszSQL & "#" & DateLiteral(Now) & "#, #12/31/9999#,?,"
 		pszSQL = pszSQL & "?,?,"
 		pszSQL = pszSQL & "?,?)"
 		cmd = New OleDbCommand(pszSQL, cn)
@@ -353,7 +353,7 @@ EventExitSub:
         End If
         ' The row is kept. Setting dt_end to now drops it from every dt_end > now query on this
         ' screen, including the duplicate checks, so its names and logon can be used again.
-        pszSQL = "UPDATE tblUsers SET dt_end = # " & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ky_user_id = " & pintH010UserID
+        pszSQL = "UPDATE tblUsers SET dt_end = # " & DateLiteral(Now()) & "# WHERE ky_user_id = " & pintH010UserID
         Dim cmd = New OleDbCommand(pszSQL, cn)
         cmd.ExecuteNonQuery()
         If Err.Number <> 0 Then
@@ -403,7 +403,7 @@ EventExitSub:
         End If
         pszSQL = "SELECT ch_first_name,ch_middle_name,ch_last_name,ch_user_logon,ky_user_id "
         pszSQL = pszSQL & "FROM tblUsers "
-        pszSQL = pszSQL & "WHERE dt_end > #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# ORDER BY ch_last_name,ch_first_name "
+        pszSQL = pszSQL & "WHERE dt_end > #" & DateLiteral(Now()) & "# ORDER BY ch_last_name,ch_first_name "
         cmd = New OleDbCommand(pszSQL, cn)
         RDR = cmd.ExecuteReader
         If Err.Number <> 0 Then
@@ -519,7 +519,7 @@ EventExitSub:
 		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE ch_first_name = ? AND ch_last_name = "
 		pszSQL = pszSQL & "? AND ch_middle_name = ? "
 		' Excludes the user being edited, so keeping the same names is not taken as a duplicate.
-		pszSQL = pszSQL & "AND dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND ky_user_id <> " & pintH010UserID
+		pszSQL = pszSQL & "AND dt_end > #" & DateLiteral(Now) & "# AND ky_user_id <> " & pintH010UserID
 		cmd = New OleDbCommand(pszSQL, cn)
 		cmd.Parameters.AddWithValue("@first", Trim(Me.txtFirstName.Text))
 		cmd.Parameters.AddWithValue("@last", Trim(Me.txtLastName.Text))
@@ -548,7 +548,7 @@ EventExitSub:
 		RDR.Close()
 
 		'check for existing user logon
-		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+		pszSQL = "SELECT ky_user_id FROM tblUsers WHERE dt_end > #" & DateLiteral(Now) & "# "
 		pszSQL = pszSQL & "AND ch_user_logon = ? "
 		' Excludes the user being edited, so keeping the same logon is not taken as a duplicate.
 		pszSQL = pszSQL & "AND ky_user_id <> " & pintH010UserID

@@ -73,7 +73,7 @@ Public Class frmIMSH013
         pszH013StorageCode = ""
         ' The cutoff is 30 days before the current moment, time of day included. Only trips
         ' shopped within that window are listed.
-        Dim pszMinimumDate As String = DateAdd(DateInterval.Day, -30, Now()).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        Dim pszMinimumDate As String = DateLiteral(DateAdd(DateInterval.Day, -30, Now()))
         ' get shopping list names for this user
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then

@@ -305,7 +305,7 @@ staleinfo:
         ' Only rows whose dt_prepared is now or later are listed. Once a row is saved with a past
         ' time, it drops off the next fill. The # delimiters make the database read Now's text as
         ' a date literal, and that text follows the machine's date format.
-        pszSQL = pszSQL & "AND dt_prepared >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_prepared >= #" & DateLiteral(Now()) & "# "
 
         '   common code
 

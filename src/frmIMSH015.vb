@@ -222,8 +222,8 @@ Public Class frmIMSH015
         pszSQL = pszSQL & "WHERE ky_user_id = " & pintLoggedUserID & " "
         ' Prepared but uncooked means prepared at or before now, with the cooked time still after
         ' now.
-        pszSQL = pszSQL & "AND dt_prepared <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_cooked > #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_prepared <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "AND dt_cooked > #" & DateLiteral(Now()) & "# "
         pszSQL = pszSQL & "AND cc_common_type = 'ST' "
         pszSQL = pszSQL & "AND cc_language = '" & pszDefaultLanguage & "' "
         pszSQL = pszSQL & "AND cc_common_value = cc_storage "
@@ -492,7 +492,7 @@ Public Class frmIMSH015
         pszSQL = "UPDATE tblShoppingListNutrients SET dt_cooked = #"
         ' The cook code is either the last method picked in the list or the code loaded with the
         ' selected record.
-        pszSQL = pszSQL & CDate(pszCookedDate).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,cc_cooking = '" & pszH015CookCode & "',"
+        pszSQL = pszSQL & DateLiteral(CDate(pszCookedDate)) & "#,cc_cooking = '" & pszH015CookCode & "',"
         pszSQL = pszSQL & "int_cooking_duration = " & CInt(txtDuration.Text) & ","
         ' OleDb binds ? parameters by position, not by name. The notes value must stay the only ?
         ' in this statement.

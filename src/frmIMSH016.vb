@@ -91,8 +91,8 @@ Public Class frmIMSH016
         pszSQL = pszSQL & "WHERE ky_user_id = " & pintLoggedUserID & " "
         ' An item counts as cooked but not yet eaten when dt_cooked is at or before the current
         ' time and dt_consumed is after it. The date literals are built from Now in month/day/year form.
-        pszSQL = pszSQL & "AND dt_cooked <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_consumed > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_cooked <= #" & DateLiteral(Now) & "# "
+        pszSQL = pszSQL & "AND dt_consumed > #" & DateLiteral(Now) & "# "
         pszSQL = pszSQL & "AND cc_common_type = 'NC' "
         pszSQL = pszSQL & "AND cc_language = ? "
         pszSQL = pszSQL & "AND cc_common_value = cc_cooking "

@@ -233,7 +233,7 @@ Public Class frmIMSH028
 
         pszSQL = "INSERT INTO tblEvents (ky_user_id,dt_start,int_duration,"
         pszSQL = pszSQL & "cc_response,ch_notes_text) VALUES ("
-        pszSQL = pszSQL & pintLoggedUserID & ",#" & CDate(pszH028Date).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,"
+        pszSQL = pszSQL & pintLoggedUserID & ",#" & DateLiteral(CDate(pszH028Date)) & "#,"
         pszSQL = pszSQL & CInt(txtDuration.Text) & ",?,"
         pszSQL = pszSQL & "?)"
 

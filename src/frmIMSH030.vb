@@ -448,8 +448,8 @@ Public Class frmIMSH030
         pszSQL = pszSQL & "AND ch_location_city = ? "
         ' Only rows whose date window holds the current moment are listed, so deleted rows are
         ' left out. Now is written as text inside # delimiters, in month-first date format.
-        pszSQL = pszSQL & "AND dt_start <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_end >= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_start <= #" & DateLiteral(Now) & "# "
+        pszSQL = pszSQL & "AND dt_end >= #" & DateLiteral(Now) & "# "
         pszSQL = pszSQL & "ORDER BY ch_location_desc"
 
         'get the data
@@ -639,7 +639,7 @@ Public Class frmIMSH030
         ' FillTheLocationsList until it is deleted. The URL and street columns are stored as a
         ' single space.
         pszSQL = pszSQL & "ch_location_desc,ch_location_street) VALUES (#12/31/9999#,"
-        pszSQL = pszSQL & CStr(pintLoggedUserID) & ",#" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,?"
+        pszSQL = pszSQL & CStr(pintLoggedUserID) & ",#" & DateLiteral(Now) & "#,?"
         pszSQL = pszSQL & ",' ',?,?"
         pszSQL = pszSQL & ",?,' ')"
 
@@ -693,7 +693,7 @@ Public Class frmIMSH030
         If pszDatabaseStatus = "none" Then Exit Sub
 
         'backdate by 1 minute to kill this row
-        Response = DateAdd(DateInterval.Minute, -1, Now).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+        Response = DateLiteral(DateAdd(DateInterval.Minute, -1, Now))
 
         'build the SQL
         pszSQL = "UPDATE tblLocations SET dt_end = #" & Response & "# "

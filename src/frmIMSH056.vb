@@ -302,7 +302,7 @@ Partial Public Class frmIMSH056
         pszSQL = pszSQL & "VALUES (?,?,?,#"
         ' Now is joined into the SQL in month/day/year form between # delimiters, as the
         ' database reads such a literal.
-        pszSQL = pszSQL & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
+        pszSQL = pszSQL & DateLiteral(Now) & "#)"
         oCmd = New OleDb.OleDbCommand(pszSQL, cn)
         ' OleDb binds ? parameters by position, so this order must match the column list of the
         ' insert, which differs from the order used in the duplicate check.

@@ -229,7 +229,7 @@ Public Class frmIMSH058
 		' the highest version text, is used.
 		pszSQL = "SELECT ch_version_desc,ky_version_id "
 		pszSQL = pszSQL & "FROM tblVersions "
-		pszSQL = pszSQL & "WHERE dt_end >= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# AND cc_mode = 'PR' "
+		pszSQL = pszSQL & "WHERE dt_end >= #" & DateLiteral(Now) & "# AND cc_mode = 'PR' "
 		pszSQL = pszSQL & "ORDER BY ch_version_desc DESC"
 		command = New OleDbCommand(pszSQL, cn)
 		resultsVersion = command.ExecuteReader
@@ -361,7 +361,7 @@ Public Class frmIMSH058
 		' The old row is closed by setting dt_end to now, which takes it out of the open-version
 		' query above. If the insert below then fails, the old row stays closed and a later run
 		' reports H058-42.
-		pszSQL = "UPDATE tblVersions SET dt_end = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " _
+		pszSQL = "UPDATE tblVersions SET dt_end = #" & DateLiteral(Now) & "# " _
 			& "WHERE ky_version_id = " & CStr(pintKeyID) & " "
 		command = New OleDbCommand(pszSQL, cn)
 		command.ExecuteNonQuery()
@@ -378,7 +378,7 @@ Public Class frmIMSH058
 		pszSQL = "INSERT INTO tblVersions (dt_start,dt_end,cc_mode,ch_version_desc,ch_version_comments) VALUES (#"
 		' The far-future end date keeps the new row open, so the next run finds it with the query
 		' above.
-		pszSQL = pszSQL & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,#12/31/9999#,'PR','" & pszNewVersion & "',?)"
+		pszSQL = pszSQL & DateLiteral(Now) & "#,#12/31/9999#,'PR','" & pszNewVersion & "',?)"
 		command = New OleDbCommand(pszSQL, cn)
 		' OLE DB matches ? placeholders by position, not by name. This value fills the single
 		' placeholder for ch_version_comments.

@@ -162,8 +162,8 @@ Module modCommon
         ' OLE DB binds "?" placeholders by position, not by the parameter name, so each
         ' AddWithValue must follow the order of the placeholders in the text.
         pszSQL = pszSQL & "WHERE cc_mode = ? "
-        pszSQL = pszSQL & "AND dt_start <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_end >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "AND dt_start <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "AND dt_end >= #" & DateLiteral(Now()) & "# "
         ' Only the first row is read, so when several rows are active the one that started last
         ' wins.
         pszSQL = pszSQL & "ORDER BY dt_start DESC"
@@ -632,8 +632,8 @@ Module modCommon
         OpenLocalDatabaseConnection()
         If pszDatabaseStatus = "none" Then Exit Sub
         pszSQL = "SELECT ky_user_id,cc_user_role FROM tblUsers "
-        pszSQL = pszSQL & " WHERE dt_start <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "AND dt_end >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & " WHERE dt_start <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "AND dt_end >= #" & DateLiteral(Now()) & "# "
         pszSQL = pszSQL & "AND ch_user_logon = ?"
         Dim cmdSelect As OleDbCommand = New OleDbCommand(pszSQL, cn)
         cmdSelect.Parameters.AddWithValue("@ch_user_logon", If(pszLoggedUser, ""))
@@ -798,10 +798,10 @@ Module modCommon
         pszSQL = pszSQL & "int_label_red,int_label_green,int_label_blue,ch_subcountry,"
         pszSQL = pszSQL & "cc_continent,int_response_days,int_speech_rate,int_speech_volume,"
         pszSQL = pszSQL & "ch_speech_voice,ky_student_id,ch_student_name FROM tblUsers,tblUserPreferences "
-        pszSQL = pszSQL & "WHERE tblUsers.dt_start <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "And tblUsers.dt_end >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "And tblUserPreferences.dt_start <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
-        pszSQL = pszSQL & "And tblUserPreferences.dt_end >= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
+        pszSQL = pszSQL & "WHERE tblUsers.dt_start <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "And tblUsers.dt_end >= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "And tblUserPreferences.dt_start <= #" & DateLiteral(Now()) & "# "
+        pszSQL = pszSQL & "And tblUserPreferences.dt_end >= #" & DateLiteral(Now()) & "# "
         pszSQL = pszSQL & "And tblUsers.ky_user_id = tblUserPreferences.ky_user_id "
         ' pintLoggedUserID must already be set by GetUserID.
         pszSQL = pszSQL & "And tblUsers.ky_user_id = " & CStr(pintLoggedUserID)
@@ -880,6 +880,14 @@ Module modCommon
         End If
     End Sub
 
+    ''' <summary>
+    ''' A date as the database reads it between # delimiters: month/day/year with the time,
+    ''' whatever the regional date format.
+    ''' </summary>
+    Public Function DateLiteral(ByVal dtValue As Date) As String
+        Return dtValue.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Public Sub CleanTheString()
         On Error Resume Next
         'COM-148
@@ -909,7 +917,7 @@ Module modCommon
         pszSQL = "INSERT INTO tblUsers (dt_start,dt_end,ch_user_logon,cc_user_role) VALUES("
         ' A dt_end of 12/31/9999 marks a row with no end date, and the lookup below relies on it
         ' to find the row just added. New users get role 'ST'.
-        pszSQL = pszSQL & "#" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,#12/31/9999#,?,'ST')"
+        pszSQL = pszSQL & "#" & DateLiteral(Now()) & "#,#12/31/9999#,?,'ST')"
         Dim cmdInsert As OleDbCommand = New OleDbCommand(pszSQL, cn)
         cmdInsert.Parameters.AddWithValue("@ch_user_logon", If(pszLoggedUser, ""))
         cmdInsert.ExecuteNonQuery()
@@ -972,7 +980,7 @@ Module modCommon
         pszSQL = pszSQL & "int_disabled_red,int_disabled_green,int_disabled_blue,int_response_days,"
         pszSQL = pszSQL & "int_speech_rate,int_speech_volume,ch_speech_voice,ky_student_id) "
         ' Uses pintLoggedUserID as set by GetUserID or AddThisUser.
-        pszSQL = pszSQL & "VALUES(" & CStr(pintLoggedUserID) & ",#" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#,#12/31/9999#,"
+        pszSQL = pszSQL & "VALUES(" & CStr(pintLoggedUserID) & ",#" & DateLiteral(Now()) & "#,#12/31/9999#,"
         pszSQL = pszSQL & "'US','EN',128,64,0,128,128,128,192,192,255,'none','none','HE','NA',"
         pszSQL = pszSQL & "'California',255,255,255,10,1,100,'Microsoft Mary',0)"
         Dim cmdInsert As OleDbCommand = New OleDbCommand(pszSQL, cn)
