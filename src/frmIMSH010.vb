@@ -332,7 +332,11 @@ Public Class frmIMSH010
 			Call WriteDiagnostics()
 		Else
 			Me.txtMessage.Text = "H010-48 Add successful"
+			' The role is cleared, so it and Add wait for the next pick, as after Update.
 			pszH010UserRole = ""
+			Me.lstRoles.ClearSelected()
+			Me.txtAdd.Enabled = False
+			Me.picAdd.Enabled = False
 		End If
 		cn.Close()
         Call FillTheUsers()

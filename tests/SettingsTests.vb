@@ -74,20 +74,26 @@ Public Class SettingsTests
         Dim frm = Run(Function() Forms.frmIMSH010)
         Assert.Contains("Heron||User|heron|", Lines(frm.lstUsers))
         Assert.False(Run(Function() frm.txtAdd.Enabled))
-        Pick(frm.lstRoles, "Teacher")
         For Each arrUser In {({"Ana", "B", "Cruz", "acruz"}), ({"Luis", "M", "Diaz", "ldiaz"})}
+            Pick(frm.lstRoles, "Teacher")
             FillUser(frm, arrUser(0), arrUser(1), arrUser(2), arrUser(3))
             ClickOn(frm.txtAdd)
             Assert.StartsWith("H010-48", TextOf(frm.txtMessage))
+            Assert.False(Run(Function() frm.txtAdd.Enabled))
         Next
         Assert.Contains("Luis|M|Diaz|ldiaz|", Lines(frm.lstUsers))
-        Assert.Equal("TE", Rows("SELECT cc_user_role FROM tblUsers WHERE ch_user_logon = 'acruz'").Single())
+        Assert.Equal({"TE", "TE"}, Rows("SELECT cc_user_role FROM tblUsers WHERE ch_user_logon IN ('acruz', 'ldiaz')"))
+        Pick(frm.lstRoles, "Teacher")
         For Each arrCase In {({"", "B", "C", "x1", "H010-21"}), ({"A", "", "C", "x1", "H010-24"}), ({"A", "B", "", "x1", "H010-27"}),
                              ({"A", "B", "C", "", "H010-30"}), ({"ana", "b", "cruz", "x1", "H010-36"}), ({"Eva", "B", "Cruz", "ACRUZ", "H010-42"})}
             FillUser(frm, arrCase(0), arrCase(1), arrCase(2), arrCase(3))
             ClickOn(frm.txtAdd)
             Assert.StartsWith(arrCase(4), TextOf(frm.txtMessage))
         Next
+        ClickOn(frm.txtMenu)
+        ClickOn(Run(Function() Forms.frmIMSH000.cmdUsers))
+        Assert.False(Run(Function() frm.txtAdd.Enabled))
+        Assert.Equal("", TextOf(frm.txtMessage))
     End Sub
 
     <Fact>
@@ -101,6 +107,7 @@ Public Class SettingsTests
         Pick(frm.lstRoles, "Parent")
         FillUser(frm, "Rosa", "T", "Vega", "rvega")
         ClickOn(frm.txtAdd)
+        Pick(frm.lstRoles, "Parent")
         FillUser(frm, "Tom", "K", "Lee", "tlee")
         ClickOn(frm.txtAdd)
         Pick(frm.lstUsers, "rvega")
