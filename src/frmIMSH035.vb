@@ -228,10 +228,11 @@ Public Class frmIMSH035
 
     Private Sub lstGenes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstGenes.SelectedIndexChanged
         On Error Resume Next
+        If lstGenes.SelectedItems.Count = 0 Then Exit Sub
         txtDelete.Enabled = True
         picDelete.Enabled = True
-        ' This event also fires when the selection is cleared. SelectedItems is then empty, the
-        ' error is logged, and pintH035GeneID keeps the id that was selected before.
+        ' This event also fires when the selection is cleared. The handler has then already left,
+        ' so Delete is not turned on with the id that was selected before.
         pintH035GeneID = CInt(lstGenes.SelectedItems(0).SubItems(5).Text)
         If Err.Number <> 0 Then
             pszErrorText = "H035-36 " + CStr(Err.Number) + " " + Err.Description
