@@ -250,6 +250,7 @@ Public Class frmIMSH003
 	Private Sub picCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picCopy.Click
 		On Error Resume Next
 		Dim mcmdH003 As OleDb.OleDbCommand
+		Dim mrcdH003 As OleDb.OleDbDataReader
 		
 		Dim pszFormatedTime As String
 		
@@ -266,8 +267,6 @@ Public Class frmIMSH003
 		OpenLocalDatabaseConnection() 'open database
 		If pszDatabaseStatus = "none" Then Exit Sub
 		' Only a tblShoppingLists row is written here; no nutrient rows are copied.
-		' txtShoppingListID still holds the original ID, so a later Update writes the suffixed
-		' description to the original list.
 		pszSQL = "INSERT INTO tblShoppingLists(dt_shopped,ky_user_id,ky_location_id,"
 		pszSQL = pszSQL & "ch_shopping_list_desc) VALUES (#12/31/9999#," & pintLoggedUserID & ","
 		pszSQL = pszSQL & pintH003LocationID & ",?)"
@@ -282,6 +281,16 @@ Public Class frmIMSH003
 			WriteDiagnostics()
 		Else
 			txtMessage.Text = "H003-48 copy successful"
+			' The screen now shows the copy, this user's newest list, so its ID replaces the
+			' original's for Update and Nutrients, and its list of nutrients is empty.
+			pszSQL = "SELECT MAX(ky_shopping_list_id) FROM tblShoppingLists WHERE ky_user_id = ?"
+			mcmdH003 = New OleDb.OleDbCommand(pszSQL, cn)
+			mcmdH003.Parameters.AddWithValue("?", pintLoggedUserID)
+			mrcdH003 = mcmdH003.ExecuteReader
+			mrcdH003.Read()
+			txtShoppingListID.Text = mrcdH003.Item(0).ToString
+			mrcdH003.Close()
+			lstNutrients.Items.Clear()
 		End If
 		cn.Close()
 	End Sub
